@@ -1,0 +1,54 @@
+Partial Class diaDeviceSetting
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCoilEnd5_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart6_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd6_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart7_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd7_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart8_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd8_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart9_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd9_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart10_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd10_5 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbQTYCoilReg_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel7 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents txtDiscreteEnd1_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart1_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart2_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd2_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart3_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd3_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart4_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd4_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart5_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd5_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart6_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd6_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart7_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd7_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart8_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd8_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart9_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd9_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart10_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd10_5 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbQTYDiscreteReg_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel8 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents txtHoldingEnd1_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart1_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart2_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd2_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart3_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd3_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart4_5 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class diaDeviceSetting
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbComPort As System.Windows.Forms.ComboBox
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbDeviceQty As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkUseHoldingReplaceInput_1to4 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtCoilEnd1_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart1_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart2_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd2_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart3_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd3_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart4_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd4_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart5_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd5_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart6_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd6_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart7_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd7_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart8_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd8_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart9_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd9_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilStart10_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCoilEnd10_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbQTYCoilReg_1to4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtDiscreteEnd1_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart1_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart2_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd2_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart3_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd3_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart4_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd4_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart5_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd5_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart6_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd6_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart7_1to4 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class diaDeviceSetting
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtDiscreteEnd7_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart8_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd8_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart9_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd9_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteStart10_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDiscreteEnd10_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbQTYDiscreteReg_1to4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtHoldingEnd1_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart1_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart2_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd2_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart3_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd3_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart4_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd4_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart5_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd5_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart6_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd6_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart7_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd7_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart8_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd8_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart9_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd9_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart10_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd10_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbQTYHoldingReg_1to4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtInputEnd1_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart1_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart2_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd2_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart3_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd3_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart4_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd4_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart5_1to4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd5_1to4 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class diaDeviceSetting
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtHoldingEnd4_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart5_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd5_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart6_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd6_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart7_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd7_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart8_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd8_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart9_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd9_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingStart10_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtHoldingEnd10_5 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbQTYHoldingReg_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents TableLayoutPanel9 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents txtInputEnd1_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart1_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart2_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd2_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart3_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd3_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart4_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd4_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart5_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd5_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart6_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd6_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart7_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd7_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart8_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd8_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart9_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd9_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputStart10_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtInputEnd10_5 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbQTYInputReg_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents grpcommand2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnProgramDeviceSettings2 As System.Windows.Forms.Button
+    Friend WithEvents btnCancel2 As System.Windows.Forms.Button
+    Friend WithEvents btnReadDeviceConfig2 As System.Windows.Forms.Button
+    Friend WithEvents grpcommand1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnReadDeviceConfig1 As System.Windows.Forms.Button
+    Friend WithEvents OK_Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnCancel1 As System.Windows.Forms.Button
+    Friend WithEvents Label200 As System.Windows.Forms.Label
+    Friend WithEvents Label201 As System.Windows.Forms.Label
+    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+End Class

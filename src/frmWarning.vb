@@ -1,0 +1,33 @@
+Public Class frmWarning
+    Dim myParant As frmPCUtility
+    ''' <summary>
+    ''' Five devices by 32 inputs, since the array bounds (4, 31) are inclusive.
+    ''' </summary>
+    Private WarningIN(4, 31) As CheckBox
+    Public Sub New(ByVal var As frmPCUtility)
+        InitializeComponent()
+        myParant = var
+        AddHandler Me.Load, AddressOf frmWarning_Load
+    End Sub
+    Private Sub Warning_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim current As CheckBox = sender
+        ' Tag packs device times 100 plus input, so 205 is device 2, input 5; input numbers must
+        ' stay below 100.
+        Dim inputN As Integer = current.Tag
+        myParant.WarningInput_g((inputN \ 100), (inputN Mod 100)) = current.Checked
+    End Sub
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        For i As Integer = 0 To myParant.ConFigDevice.DeviceQty - 1
+            ' The fifth device, index 4, uses its own warning count.
+            If (i < 4) Then
+                For i2 As Integer = 0 To myParant.ConFigDevice.WarningQty_1to4 - 1
+                    WarningIN(i, i2).Checked = myParant.WarningInput_g(i, i2)
+                Next
+            Else
+                For i2 As Integer = 0 To myParant.ConFigDevice.WarningQty_5 - 1
+                    WarningIN(i, i2).Checked = myParant.WarningInput_g(i, i2)
+                Next
+            End If
+        Next
+    End Sub
+End Class
