@@ -4,7 +4,6 @@ Imports System.Text.RegularExpressions
 Imports Microsoft.VisualBasic.ApplicationServices
 
 Imports PC_Utility.PublicClass
-Imports WgDeviceList = System.Collections.Generic.List(Of PC_Utility.PublicClass.WgDevice)
 Imports PC_Utility.Stage_Main
 Imports System.Xml.XPath
 Partial Public Class diaDeviceSetting
@@ -14,12 +13,12 @@ Partial Public Class diaDeviceSetting
     ''' These arrays are indexed by segment number. Segment n's start is compared with segment n-1's
     ''' end, and each end with its own start.
     ''' </summary>
-    Private SegCoilAddrStart_1to4(),
-            SegCoilAddrEnd_1to4(),
-            SegReadAddrStart_5(),
-            SegReadAddrEnd_5(),
-            SegWriteAddrStart_5(),
-            SegWriteAddrEnd_5() As Integer
+    Private SegCoilAddrStart_1to4(10),
+            SegCoilAddrEnd_1to4(10),
+            SegReadAddrStart_5(10),
+            SegReadAddrEnd_5(10),
+            SegWriteAddrStart_5(10),
+            SegWriteAddrEnd_5(10) As Integer
 
 #Region "Analog Output"
 

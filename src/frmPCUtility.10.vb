@@ -6,13 +6,6 @@ Partial Public Class frmPCUtility
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Indexed (device)(range number 0 to 9). Each inner array needs an entry for every range the
-    ''' layout enables, so up to ten.
-    ''' </summary>
-    Private ReadReg_Modified()() As Boolean
-    Private DiscreteReg_Modified()() As Boolean
-
-    ''' <summary>
     ''' Compares one device's fresh poll with the stored copy, marks each configured range that
     ''' changed, then stores the new values. The incoming arrays use the same absolute addressing as
     ''' the stored ones, so they must be at least as long over the configured ranges.

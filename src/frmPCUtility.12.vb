@@ -3,7 +3,7 @@ Imports Dataweb.NShape
 Partial Public Class frmPCUtility
     Inherits Form
 
-    Private Sub changeShapeColor(myShape As Shape, Run As Boolean)
+    Private Sub changeShapeColor(myShape As Shape, Optional Run As Boolean = True)
         If myShape Is Nothing Then Return
         If myShape.ToString().Equals("GeneralShapes.CircularArc") Then
             Return

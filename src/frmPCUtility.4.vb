@@ -6,12 +6,6 @@ Imports System.Threading
 Partial Public Class frmPCUtility
     Inherits System.Windows.Forms.Form
 
-    Private NextSeq()() As Integer
-    Private NextSeq_Fail()() As Integer
-    Public script()() As ISCript
-    Private TimeOut()() As UInt16
-    Public dirty()() As Boolean
-
     Private Sub closed_App()
         timControl.Enabled = False
 

@@ -12,8 +12,6 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Partial Public Class frmPCUtility
     Inherits System.Windows.Forms.Form
 
-    Dim NextSeq()() As Integer
-    Dim NextSeq_Fail()() As Integer
 
 
     ''' <summary>

@@ -6,9 +6,6 @@ Imports Dataweb.NShape.Advanced
 Partial Public Class frmPCUtility
     Inherits System.Windows.Forms.Form
 
-    Public script()() As ISCript
-    Private TimeOut()() As UShort
-    Public dirty()() As Boolean
     Private Function creatAllScript() As Boolean
         'creat IScript for every state here.
         Dim progress As New progressCompile()

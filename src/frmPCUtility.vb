@@ -57,6 +57,10 @@ Partial Public Class frmPCUtility
     Public StateMachineModified(4) As Boolean
     Public EntireStateMachine_Modified As Boolean
 
+    ''' <summary>
+    ''' Indexed (device)(range number 0 to 9). Each inner array needs an entry for every range the
+    ''' layout enables, so up to ten.
+    ''' </summary>
     Private ReadReg_Modified(4)() As Boolean
     Private DiscreteReg_Modified(4)() As Boolean
     Private EnableCom_Modified() As Boolean = {True, True, True, True, True}
