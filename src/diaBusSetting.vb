@@ -36,7 +36,6 @@ Public Class diaBusSetting
             SerialPort1.Handshake = IO.Ports.Handshake.None
             SerialPort1.PortName = cmbComPort.SelectedItem
             SerialPort1.RtsEnable = False
-            SerialPort1.ReceivedBytesThreshold = 1
             SerialPort1.Open()
 
             SerialPort1.DiscardInBuffer()

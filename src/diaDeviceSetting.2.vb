@@ -1323,6 +1323,7 @@ Partial Public Class diaDeviceSetting
                 ' Set after both blocks are written and before the confirmation, so it is set even
                 ' if the confirmation fails. It is set again unconditionally at the end.
                 frmMonitorReg.changed = True
+                frmFaultInput.changed = True
 
                 'SEND CONFIRMATION COMMAND
                 regs2(0) = &HFFFFS
@@ -1393,6 +1394,7 @@ Partial Public Class diaDeviceSetting
         ' Set on every exit that reaches this point, including after failed writes.
         myParent.menuItemComOnline.Visible = True
         frmMonitorReg.changed = True
+        frmFaultInput.changed = True
 
     End Sub
 End Class

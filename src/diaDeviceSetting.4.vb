@@ -236,6 +236,7 @@ Partial Public Class diaDeviceSetting
         'change the display
         'usually global changes, for easy process, it will be global overlap others
         frmMonitorReg.changed = True
+        frmFaultInput.changed = True
 
     End Sub
 

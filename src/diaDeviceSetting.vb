@@ -127,37 +127,30 @@ Partial Public Class diaDeviceSetting
     Private Device_5_HoldingReg_Use6Bits As Boolean
 
     ''' <summary>
-    ''' These arrays are declared without a size, so each stays Nothing until it is filled by ReDim
-    ''' or assignment. Indexing it, looping over it or reading Length before then throws
-    ''' NullReferenceException. Each Start array has an End twin, and both must be sized together so
-    ''' that one index names the same segment in each.
+    ''' These arrays are indexed by segment number 1 to 10 (element 0 stays unused). Each Start
+    ''' array has an End twin of the same size, so that one index names the same segment in each.
     ''' </summary>
-    Private SegReadAddrStart_1to4() As Integer
-    Private SegReadAddrEnd_1to4() As Integer
-    Private SegWriteAddrStart_1to4() As Integer
-    Private SegWriteAddrEnd_1to4() As Integer
+    Private SegReadAddrStart_1to4(10) As Integer
+    Private SegReadAddrEnd_1to4(10) As Integer
+    Private SegWriteAddrStart_1to4(10) As Integer
+    Private SegWriteAddrEnd_1to4(10) As Integer
 
     ''' <summary>
     ''' The discrete and coil ranges are kept in their own arrays, apart from the register ranges
-    ''' above. Each pair follows the same rule: sized together and Nothing until filled.
+    ''' above. Each pair follows the same rule: sized together.
     ''' </summary>
-    Private SegDiscreteAddrStart_1to4() As Integer
-    Private SegDiscreteAddrEnd_1to4() As Integer
-    Private SegCoilAddrEnd_1to4() As Integer
+    Private SegDiscreteAddrStart_1to4(10) As Integer
+    Private SegDiscreteAddrEnd_1to4(10) As Integer
 
     ''' <summary>
     ''' Unit 5's arrays have the same shape as the _1to4 arrays but are independent of them. Filling
-    ''' one set leaves the other unchanged, and each set can be Nothing on its own.
+    ''' one set leaves the other unchanged.
     ''' </summary>
-    Private SegReadAddrStart_5() As Integer
-    Private SegReadAddrEnd_5() As Integer
-    Private SegWriteAddrStart_5() As Integer
-    Private SegWriteAddrEnd_5() As Integer
 
-    Private SegDiscreteAddrStart_5() As Integer
-    Private SegDiscreteAddrEnd_5() As Integer
-    Private SegCoilAddrStart_5() As Integer
-    Private SegCoilAddrEnd_5() As Integer
+    Private SegDiscreteAddrStart_5(10) As Integer
+    Private SegDiscreteAddrEnd_5(10) As Integer
+    Private SegCoilAddrStart_5(10) As Integer
+    Private SegCoilAddrEnd_5(10) As Integer
 
     ''' <summary>
     ''' In VB.NET the As Boolean applies to every name on the line, so all three fields are Boolean

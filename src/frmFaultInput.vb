@@ -73,6 +73,42 @@ Public Class frmFaultInput
         Next
     End Sub
     ''' <summary>
+    ''' Make one named check box per configured fault and discrete input of each device
+    ''' </summary>
+    Private Sub Parameter_changed()
+        Dim grpFault() As GroupBox = {grpDevice1Fault, grpDevice2Fault, grpDevice3Fault, grpDevice4Fault, grpDevice5Fault}
+        Dim grpDiscrete() As GroupBox = {grpDevice1Discrete, grpDevice2Discrete, grpDevice3Discrete, grpDevice4Discrete, grpDevice5Discrete}
+        Dim i, k, qty As Integer
+        Dim ck As CheckBox
+
+        For i = 0 To 4
+            grpFault(i).Controls.Clear()
+            grpDiscrete(i).Controls.Clear()
+        Next
+        For i = 0 To myParant.ConFigDevice.DeviceQty - 1
+            qty = IIf(i < 4, myParant.ConFigDevice.FaultQty_1to4, myParant.ConFigDevice.FaultQty_5)
+            For k = 0 To qty - 1
+                ck = New CheckBox
+                ck.Text = CallByName(myParant.ConFigDevice, "Fault1Name" & (k + 1) & IIf(i < 4, "_1to4", "_5"), CallType.Get)
+                ck.Tag = i * 100 + k
+                ck.SetBounds(10 + (k \ 8) * 140, 18 + (k Mod 8) * 25, 135, 22)
+                AddHandler ck.CheckedChanged, AddressOf Fault_CheckedChanged
+                grpFault(i).Controls.Add(ck)
+                FaultIN(i, k) = ck
+            Next
+            qty = IIf(i < 4, myParant.ConFigDevice.DinQty_1to4, myParant.ConFigDevice.DinQty_5)
+            For k = 0 To qty - 1
+                ck = New CheckBox
+                ck.Text = CallByName(myParant.ConFigDevice, "Din" & (k + 1) & "Name" & IIf(i < 4, "_1to4", "_5"), CallType.Get)
+                ck.Tag = i * 100 + k
+                ck.SetBounds(10 + k * 140, 20, 135, 22)
+                AddHandler ck.CheckedChanged, AddressOf Din_CheckedChanged
+                grpDiscrete(i).Controls.Add(ck)
+                DiscreteIN(i, k) = ck
+            Next
+        Next
+    End Sub
+    ''' <summary>
     ''' Check box fault in change
     ''' </summary>
     Private Sub Fault_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -216,6 +216,7 @@ Partial Public Class frmPCUtility
                 Next i
 
                 frmMonitorReg.changed = True
+                frmFaultInput.changed = True
 
                 Dim ReturnInt As Integer = CreateConnectionArray()
                 If ReturnInt < 0 Then

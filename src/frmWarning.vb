@@ -16,6 +16,25 @@ Public Class frmWarning
         Dim inputN As Integer = current.Tag
         myParant.WarningInput_g((inputN \ 100), (inputN Mod 100)) = current.Checked
     End Sub
+    ''' <summary>
+    ''' Make one named check box per configured warning input of each device
+    ''' </summary>
+    Private Sub frmWarning_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim grpWarning() As GroupBox = {grpDevice1Warning, grpDevice2Warning, grpDevice3Warning, grpDevice4Warning, grpDevice5Warning}
+        Dim qty As Integer
+        For i As Integer = 0 To myParant.ConFigDevice.DeviceQty - 1
+            qty = IIf(i < 4, myParant.ConFigDevice.WarningQty_1to4, myParant.ConFigDevice.WarningQty_5)
+            For i2 As Integer = 0 To qty - 1
+                Dim ck As New CheckBox
+                ck.Text = CallByName(myParant.ConFigDevice, "Warning1Name" & (i2 + 1) & IIf(i < 4, "_1to4", "_5"), CallType.Get)
+                ck.Tag = i * 100 + i2
+                ck.SetBounds(10 + (i2 \ 8) * 140, 18 + (i2 Mod 8) * 25, 135, 22)
+                AddHandler ck.CheckedChanged, AddressOf Warning_CheckedChanged
+                grpWarning(i).Controls.Add(ck)
+                WarningIN(i, i2) = ck
+            Next
+        Next
+    End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         For i As Integer = 0 To myParant.ConFigDevice.DeviceQty - 1
             ' The fifth device, index 4, uses its own warning count.
