@@ -35,13 +35,20 @@ Public Class NShapeProjectTests
 
     ''' <summary>
     ''' Answers the next file dialog (under Mono a form of its own) as a user does: types the file
-    ''' name and presses Save or Open.
+    ''' name and presses Save or Open. A message of the dialog's own (such as its remembered folder
+    ''' being gone) is dismissed first.
     ''' </summary>
     Private Shared Sub AnswerFileDialog(fileName As String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
-                               Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
+                               Dim forms As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+                               Dim dialog As Form = forms.FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
                                If dialog Is Nothing Then Return
+                               Dim message As Form = forms.FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                               If message IsNot Nothing Then
+                                   message.Close()
+                                   Return
+                               End If
                                t.Stop()
                                dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
                                dialog.AcceptButton.PerformClick()

@@ -12,7 +12,7 @@ Public Class ScriptTests
             dlg.Show()
             shownScript = dlg.scriptRichText.Tex
             shownTimeout = dlg.txtTimeout.Text
-            dlg.OK_Button.PerformClick()
+            CallPrivate(dlg, "OK_Button_Click", dlg.OK_Button, EventArgs.Empty)
             Return dlg.script
         End Using
     End Function
