@@ -98,7 +98,7 @@ Namespace Dataweb.NShape
         ''' &lt;project&gt;&lt;design&gt;&lt;lineStyle name width color/&gt;...&lt;fillStyle name color/&gt;...&lt;/design&gt;
         ''' &lt;templates&gt;&lt;template name&gt;&lt;shape .../&gt;&lt;/template&gt;...&lt;/templates&gt;
         ''' &lt;diagrams&gt;&lt;diagram name width height&gt;&lt;shape .../&gt;... (in collection order)&lt;/diagram&gt;...&lt;/diagrams&gt;&lt;/project&gt;
-        ''' A shape: kind, id, template, caption, lineStyle, fillStyle, domain, x, y, width, height
+        ''' A shape: kind, id, template, caption, lineStyle, fillStyle, x, y, width, height
         ''' (planar), x1 y1 x2 y2 (arc ends), pinX pinY (label), and one &lt;glue own shape point/&gt;
         ''' per glued point (shape = the other shape's id).
         ''' </summary>
@@ -143,7 +143,6 @@ Namespace Dataweb.NShape
             s.Restore(If(e.@id Is Nothing, CObj(Guid.NewGuid()), CObj(Guid.Parse(e.@id))), template)
             s.SetCaptionText(0, e.@caption)
             If e.@lineStyle IsNot Nothing Then s.LineStyle = design.LineStyles(e.@lineStyle)
-            If e.@domain IsNot Nothing Then s.SecurityDomainName = CChar(e.@domain)
             Dim planar As PlanarShape = TryCast(s, PlanarShape)
             If planar IsNot Nothing Then
                 planar.SetBounds(CInt(e.@x), CInt(e.@y), CInt(e.@width), CInt(e.@height))
@@ -189,7 +188,6 @@ Namespace Dataweb.NShape
             If withId AndAlso s.Template IsNot Nothing Then e.Add(New XAttribute("template", s.Template.Name))
             e.Add(New XAttribute("caption", s.GetCaptionText(0)))
             If s.LineStyle IsNot Nothing Then e.Add(New XAttribute("lineStyle", s.LineStyle.Name))
-            If withId Then e.Add(New XAttribute("domain", s.SecurityDomainName))
             Dim planar As PlanarShape = TryCast(s, PlanarShape)
             If planar IsNot Nothing Then
                 e.Add(New XAttribute("x", planar.X), New XAttribute("y", planar.Y), New XAttribute("width", planar.Width), New XAttribute("height", planar.Height))

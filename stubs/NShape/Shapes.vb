@@ -463,8 +463,8 @@ Namespace Dataweb.NShape.GeneralShapes
         End Function
 
         Protected Overrides Function GetControlPoints() As IEnumerable(Of KeyValuePair(Of ControlPointId, ControlPointCapabilities))
-            Return {New KeyValuePair(Of ControlPointId, ControlPointCapabilities)(-1, ControlPointCapabilities.All),
-                    New KeyValuePair(Of ControlPointId, ControlPointCapabilities)(-2, ControlPointCapabilities.All)}
+            Return {New KeyValuePair(Of ControlPointId, ControlPointCapabilities)(-1, ControlPointCapabilities.Resize Or ControlPointCapabilities.Glue),
+                    New KeyValuePair(Of ControlPointId, ControlPointCapabilities)(-2, ControlPointCapabilities.Resize Or ControlPointCapabilities.Glue)}
         End Function
 
         Public Overrides Function GetControlPointPosition(id As ControlPointId) As Point
