@@ -6,6 +6,8 @@ Public Class InputWindowTests
     Private Shared Function ShownMain() As frmPCUtility
         Dim main As New frmPCUtility()
         main.Show()
+        ' Drop what Load read from a Garneza_Cur.dcfg in the folder; each test sets its own.
+        main.ConFigDevice = New ConFigDeviceStru()
         Return main
     End Function
 
