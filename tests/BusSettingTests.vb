@@ -10,7 +10,7 @@ Imports System.Runtime.CompilerServices
 Public Class BusSettingTests
     Implements IDisposable
 
-    Private ReadOnly oldDir As String = Environment.CurrentDirectory
+    Private ReadOnly oldDir As String = EnterScratchFolder()
     Private ReadOnly socat As Process
     Private board As Process
     Private ReadOnly boardOut As New System.Text.StringBuilder
@@ -18,7 +18,6 @@ Public Class BusSettingTests
     Private ReadOnly dia As diaBusSetting
 
     Public Sub New()
-        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
         socat = Process.Start("socat", "pty,raw,echo=0,link=COM3 pty,raw,echo=0,link=board.pty")
         Do While Not (File.Exists("COM3") AndAlso File.Exists("board.pty"))
             Threading.Thread.Sleep(50)
@@ -43,27 +42,12 @@ Public Class BusSettingTests
     ' Searches, picks COM3 and presses OK as a user does, closing its progress dialog after
     ' half a second and its message boxes, whose texts it keeps.
     Private Sub SearchAndProgram()
-        Dim closer As New Timer()
-        closer.Interval = 100
-        AddHandler closer.Tick, Sub()
-                                    For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-                                        If TypeOf f Is ProgressDialog AndAlso CInt(GetPrivate(f, "Count")) >= 5 Then
-                                            f.Close()
-                                        ElseIf f.GetType().Name = "MessageBoxForm" Then
-                                            messages.Add(CStr(GetPrivate(f, "msgbox_text")))
-                                            f.Close()
-                                        End If
-                                    Next
-                                End Sub
-        closer.Start()
-        Try
+        Using AnswerMessageBoxes(messages, Function(f) TypeOf f Is ProgressDialog AndAlso CInt(GetPrivate(f, "Count")) >= 5)
             CallPrivate(dia, "btnSearch_Click", Nothing, EventArgs.Empty)
             Assert.Contains("COM3", dia.cmbComPort.Items.Cast(Of String)())
             dia.cmbComPort.SelectedItem = "COM3"
             CallPrivate(dia, "OK_Button_Click", Nothing, EventArgs.Empty)
-        Finally
-            closer.Dispose()
-        End Try
+        End Using
     End Sub
 
     <Fact>
@@ -98,9 +82,7 @@ Public Class BusSettingTests
                 p.WaitForExit()
             End If
         Next
-        Dim dir As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = oldDir
-        Directory.Delete(dir, True)
+        LeaveScratchFolder(oldDir)
     End Sub
 
 End Class

@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports Dataweb.NShape
 Imports Dataweb.NShape.WinFormsUI
 
@@ -8,31 +7,35 @@ Imports Dataweb.NShape.WinFormsUI
 ''' key handling and the main form's frmState handlers.
 ''' </summary>
 Public Class DisplayTests
+    Implements IDisposable
 
-    Private Shared Function StartMain() As frmPCUtility
-        Dim app As New PC_Utility.My.MyApplication()
-        CallPrivate(app, "OnCreateMainForm")
-        Dim main As frmPCUtility = CType(GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app), frmPCUtility)
-        main.Show()
+    Private ReadOnly main As frmPCUtility = StartMain()
+    Private ReadOnly display As Display
+
+    Public Sub New()
         main.NewToolStripMenuItem.PerformClick()
-        Return main
-    End Function
+        display = main.frmDevice(0).DisplayNshape
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        main.Close()
+    End Sub
 
     ''' <summary>Chooses the toolbox row of that title, as a click in ListView1 does.</summary>
-    Private Shared Sub ChooseTool(main As frmPCUtility, title As String)
+    Private Sub ChooseTool(title As String)
         For Each item As ListViewItem In main.ListView1.Items
             item.Selected = item.Text = title
         Next
     End Sub
 
     ''' <summary>A left click at a diagram point (zoom 100%, no scrolling).</summary>
-    Private Shared Sub ClickAt(display As Display, x As Integer, y As Integer)
+    Private Sub ClickAt(x As Integer, y As Integer)
         Dim e As New MouseEventArgs(MouseButtons.Left, 1, x + display.DiagramMargin, y + display.DiagramMargin, 0)
         CallPrivate(display, "OnMouseDown", e)
         CallPrivate(display, "OnMouseUp", e)
     End Sub
 
-    Private Shared Sub DragFrom(display As Display, x As Integer, y As Integer, toX As Integer, toY As Integer)
+    Private Sub DragFrom(x As Integer, y As Integer, toX As Integer, toY As Integer)
         Dim m As Integer = display.DiagramMargin
         CallPrivate(display, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x + m, y + m, 0))
         CallPrivate(display, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, toX + m, toY + m, 0))
@@ -41,76 +44,58 @@ Public Class DisplayTests
 
     <Fact>
     Public Sub InsertingVerifyGivesTrueFalseLabelsAndEnablesSave()
-        Dim main As frmPCUtility = StartMain()
-        Try
-            Dim display As Display = main.frmDevice(0).DisplayNshape
-            Assert.False(main.SaveToolStripMenuItem.Enabled)
-            ChooseTool(main, "Verify")
-            ClickAt(display, 200, 150)
+        Assert.False(main.SaveToolStripMenuItem.Enabled)
+        ChooseTool("Verify")
+        ClickAt(200, 150)
 
-            Dim shapes = display.Diagram.Shapes
-            Assert.Equal(3, shapes.Count)
-            Dim verify As Shape = shapes.First(Function(s) s.ToString() = "GeneralShapes.Ellipse")
-            Dim labels = shapes.Where(Function(s) s.ToString() = "GeneralShapes.Label").ToList()
-            Assert.Equal({"False", "True"}, labels.Select(Function(l) CType(l, Advanced.ICaptionedShape).GetCaptionText(0)).OrderBy(Function(t) t))
-            Assert.All(labels, Sub(l) Assert.NotEqual(0, CInt(l.IsConnected(l.GetControlPointIds(ControlPointCapabilities.Connect).First(), verify))))
-            Assert.True(main.SaveToolStripMenuItem.Enabled)
-        Finally
-            main.Close()
-        End Try
+        Dim shapes = display.Diagram.Shapes
+        Assert.Equal(3, shapes.Count)
+        Dim verify As Shape = shapes.First(Function(s) s.ToString() = "GeneralShapes.Ellipse")
+        Dim labels = shapes.Where(Function(s) s.ToString() = "GeneralShapes.Label").ToList()
+        Assert.Equal({"False", "True"}, labels.Select(Function(l) CType(l, Advanced.ICaptionedShape).GetCaptionText(0)).OrderBy(Function(t) t))
+        Assert.All(labels, Sub(l) Assert.NotEqual(0, CInt(l.IsConnected(l.GetControlPointIds(ControlPointCapabilities.Connect).First(), verify))))
+        Assert.True(main.SaveToolStripMenuItem.Enabled)
     End Sub
 
     <Fact>
     Public Sub ClickMarksInitialStateUnlessLocked()
-        Dim main As frmPCUtility = StartMain()
-        Try
-            Dim display As Display = main.frmDevice(0).DisplayNshape
-            ChooseTool(main, "Action")
-            ClickAt(display, 100, 100)
-            ChooseTool(main, "Action")
-            ClickAt(display, 300, 100)
-            Dim first As Shape = display.Diagram.Shapes(1)
-            Dim second As Shape = display.Diagram.Shapes(0)
-            Dim thick As LineStyle = main.ProjectNShape.Design.LineStyles.Thick
+        ChooseTool("Action")
+        ClickAt(100, 100)
+        ChooseTool("Action")
+        ClickAt(300, 100)
+        Dim first As Shape = display.Diagram.Shapes(1)
+        Dim second As Shape = display.Diagram.Shapes(0)
+        Dim thick As LineStyle = main.ProjectNShape.Design.LineStyles.Thick
 
-            ClickAt(display, 100, 100)
-            Assert.Same(thick, first.LineStyle)
-            Assert.Equal("***", first.Tag)
+        ClickAt(100, 100)
+        Assert.Same(thick, first.LineStyle)
+        Assert.Equal("***", first.Tag)
 
-            ClickAt(display, 300, 100)
-            Assert.Same(thick, second.LineStyle)
-            Assert.NotSame(thick, first.LineStyle)
-            Assert.Equal("", first.Tag)
+        ClickAt(300, 100)
+        Assert.Same(thick, second.LineStyle)
+        Assert.NotSame(thick, first.LineStyle)
+        Assert.Equal("", first.Tag)
 
-            main.InitialStateLockToolStripMenuItem.PerformClick()
-            ClickAt(display, 100, 100)
-            Assert.Same(thick, second.LineStyle)
-            Assert.NotSame(thick, first.LineStyle)
-        Finally
-            main.Close()
-        End Try
+        main.InitialStateLockToolStripMenuItem.PerformClick()
+        ClickAt(100, 100)
+        Assert.Same(thick, second.LineStyle)
+        Assert.NotSame(thick, first.LineStyle)
     End Sub
 
     <Fact>
     Public Sub OnlineDomainAllowsMovingButNotDeletingOrInserting()
-        Dim main As frmPCUtility = StartMain()
-        Try
-            Dim display As Display = main.frmDevice(0).DisplayNshape
-            ChooseTool(main, "Action")
-            ClickAt(display, 100, 100)
-            main.menuItemComOnline.Text = "Disconnect"
-            CallPrivate(main, "setSecurity")
-            Dim state As Shape = display.Diagram.Shapes(0)
+        ChooseTool("Action")
+        ClickAt(100, 100)
+        main.menuItemComOnline.Text = "Disconnect"
+        CallPrivate(main, "setSecurity")
+        Dim state As Shape = display.Diagram.Shapes(0)
 
-            DragFrom(display, 100, 100, 150, 120)
-            Assert.Equal(New Point(150, 120), New Point(state.X, state.Y))
-            CallPrivate(display, "OnKeyDown", New KeyEventArgs(Keys.Delete))
-            ChooseTool(main, "Action")
-            ClickAt(display, 400, 300)
-            Assert.Equal({state}, display.Diagram.Shapes.ToArray())
-        Finally
-            main.Close()
-        End Try
+        DragFrom(100, 100, 150, 120)
+        Assert.Equal(New Point(150, 120), New Point(state.X, state.Y))
+        CallPrivate(display, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+        ChooseTool("Action")
+        ClickAt(400, 300)
+        Assert.Equal({state}, display.Diagram.Shapes.ToArray())
     End Sub
 
 End Class

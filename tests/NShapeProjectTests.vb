@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Dataweb.NShape
 Imports Dataweb.NShape.Advanced
 Imports Dataweb.NShape.Controllers
@@ -11,49 +10,12 @@ Imports Dataweb.NShape.Controllers
 Public Class NShapeProjectTests
     Implements IDisposable
 
-    Private ReadOnly oldDir As String = Environment.CurrentDirectory
-    Private ReadOnly main As frmPCUtility
-
-    Public Sub New()
-        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
-        For Each ext In {".nspj", ".scr"}
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Garneza_Empty" & ext), "Garneza_Empty" & ext)
-            File.Copy("Garneza_Empty" & ext, "Garneza_Cur" & ext)
-        Next
-        Dim app As New PC_Utility.My.MyApplication()
-        CallPrivate(app, "OnCreateMainForm")
-        main = CType(GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app), frmPCUtility)
-        main.Show()
-    End Sub
+    Private ReadOnly oldDir As String = EnterScratchFolder()
+    Private ReadOnly main As frmPCUtility = StartMain()
 
     Public Sub Dispose() Implements IDisposable.Dispose
         main.Close()
-        Dim dir As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = oldDir
-        Directory.Delete(dir, True)
-    End Sub
-
-    ''' <summary>
-    ''' Answers the next file dialog (under Mono a form of its own) as a user does: types the file
-    ''' name and presses Save or Open. A message of the dialog's own (such as its remembered folder
-    ''' being gone) is dismissed first.
-    ''' </summary>
-    Private Shared Sub AnswerFileDialog(fileName As String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim forms As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
-                               Dim dialog As Form = forms.FirstOrDefault(Function(f) f.GetType().Name = "DialogForm")
-                               If dialog Is Nothing Then Return
-                               Dim message As Form = forms.FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-                               If message IsNot Nothing Then
-                                   message.Close()
-                                   Return
-                               End If
-                               t.Stop()
-                               dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                               dialog.AcceptButton.PerformClick()
-                           End Sub
-        t.Start()
+        LeaveScratchFolder(oldDir)
     End Sub
 
     Private Function Insert(device As Integer, title As String, caption As String, x As Integer, y As Integer) As Shape
@@ -77,14 +39,6 @@ Public Class NShapeProjectTests
     Private Shared Function Describe(diagram As Diagram) As List(Of String)
         Return diagram.Shapes.Select(Function(s) String.Join(" ", s.Id, s, s.Template, CType(s, ICaptionedShape).GetCaptionText(0), s.LineStyle,
                                                               String.Join(",", s.GetConnections().Select(Function(c) $"{c.OwnPoint}>{c.OtherShape.Id}:{c.OtherPoint}")))).ToList()
-    End Function
-
-    ''' <summary>Sizes Device 1's transition tables as Connect does, then runs CreateConnectionArray.</summary>
-    Private Function CreateConnectionArray() As Integer
-        Dim count As Integer = main.frmDevice(0).DisplayNshape.Diagram.Shapes.Count
-        CType(GetPrivate(main, "NextSeq"), Integer()())(0) = Enumerable.Repeat(-1, count).ToArray()
-        CType(GetPrivate(main, "NextSeq_Fail"), Integer()())(0) = Enumerable.Repeat(-1, count).ToArray()
-        Return CInt(CallPrivate(main, "CreateConnectionArray"))
     End Function
 
     <Fact>
@@ -132,7 +86,7 @@ Public Class NShapeProjectTests
         Assert.Same(main.ProjectNShape.Design.LineStyles.Thick, opened.Shapes(iStart).LineStyle)
         Assert.Equal(iStart, CallPrivate(main, "getInitialStateShapeNumber", opened))
 
-        Assert.Equal(1, CreateConnectionArray())
+        Assert.Equal(1, CreateConnectionArray(main))
         Dim nextSeq As Integer() = CType(GetPrivate(main, "NextSeq"), Integer()())(0)
         Dim nextSeqFail As Integer() = CType(GetPrivate(main, "NextSeq_Fail"), Integer()())(0)
         Assert.Equal(iCheck, nextSeq(iStart))
@@ -147,7 +101,7 @@ Public Class NShapeProjectTests
         Dim start As Shape = Insert(0, "Action", "Start", 100, 100)
         Link(start, 5, Nothing, 0)
 
-        Assert.Equal(-1, CreateConnectionArray())
+        Assert.Equal(-1, CreateConnectionArray(main))
     End Sub
 
 End Class

@@ -5,6 +5,13 @@ Imports Dataweb.NShape
 ''' (behind the Modbus licence check, which cannot pass here).
 ''' </summary>
 Public Class ScriptTests
+    Implements IDisposable
+
+    Private ReadOnly main As frmPCUtility = StartMain()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        main.Dispose()
+    End Sub
 
     ''' <summary>Opens the dialog on the shape, keeps what it shows, and returns the tag OK stores.</summary>
     Private Shared Function EditAndOk(shape As Shape, ByRef shownScript As String, ByRef shownTimeout As String) As String
@@ -19,31 +26,23 @@ Public Class ScriptTests
 
     <Fact>
     Public Sub DialogShowsScriptAndTimeoutAndOkStoresTheSameTag()
-        Dim main As New frmPCUtility()
-        main.Show()
-        Try
-            Dim verify As Shape = main.ProjectNShape.Repository.GetTemplate("Verify").CreateShape()
-            For Each tag In {"***WriteReg(40001) = 5### 250", "WriteReg(40001) = 5### 250"}
-                verify.Tag = tag
-                For reopen = 1 To 2
-                    Dim shownScript As String = Nothing, shownTimeout As String = Nothing
-                    verify.Tag = EditAndOk(verify, shownScript, shownTimeout)
-                    Assert.Equal("WriteReg(40001) = 5", shownScript)
-                    Assert.Equal("250", shownTimeout)
-                    Assert.Equal(tag, verify.Tag)
-                Next
+        Dim verify As Shape = main.ProjectNShape.Repository.GetTemplate("Verify").CreateShape()
+        For Each tag In {"***WriteReg(40001) = 5### 250", "WriteReg(40001) = 5### 250"}
+            verify.Tag = tag
+            For reopen = 1 To 2
+                Dim shownScript As String = Nothing, shownTimeout As String = Nothing
+                verify.Tag = EditAndOk(verify, shownScript, shownTimeout)
+                Assert.Equal("WriteReg(40001) = 5", shownScript)
+                Assert.Equal("250", shownTimeout)
+                Assert.Equal(tag, verify.Tag)
             Next
-        Finally
-            main.Dispose()
-        End Try
+        Next
     End Sub
 
     <Fact>
     Public Sub ConnectCompilesActionScriptAndNamesStateThatFails()
-        Dim main As New frmPCUtility()
-        Dim answer As Timer = Nothing
-        main.Show()
-        Try
+        Dim messages As New List(Of String)
+        Using AnswerMessageBoxes(messages)
             main.ConFigDevice.DeviceQty = 1
             main.frmDevice(0).Show()
             Dim action As Shape = main.ProjectNShape.Repository.GetTemplate("Action").CreateShape()
@@ -51,18 +50,8 @@ Public Class ScriptTests
             action.Tag = "***WriteReg(40003) = ReadReg(30002) + 1 ' copy" & vbCrLf & "CoilReg(2) = True"
             main.frmDevice(0).DisplayNshape.Diagram.Shapes.Add(action)
             main.StateMachineModified(0) = True
-            ' Answers every message box with OK, keeping its text.
-            Dim shown As String = Nothing
-            answer = New Timer With {.Interval = 100}
-            AddHandler answer.Tick, Sub()
-                                        Dim box As Form = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Modal)
-                                        If box Is Nothing Then Return
-                                        shown = CStr(GetPrivate(box, "msgbox_text"))
-                                        box.Controls.OfType(Of Button)().First().PerformClick()
-                                    End Sub
-            answer.Start()
 
-            Assert.True(CBool(CallPrivate(main, "creatAllScript")), shown)
+            Assert.True(CBool(CallPrivate(main, "creatAllScript")), String.Join(" | ", messages))
             Dim readReg(9) As UShort, writeReg(9) As UShort
             Dim coilReg(9), discreteReg(9), digitalInput(4), faultInput(9), warningInput(9), enableCom(4) As Boolean
             readReg(1) = 41
@@ -74,11 +63,8 @@ Public Class ScriptTests
             action.Tag = "WriteReg(40001) = Undeclared"
             main.StateMachineModified(0) = True
             Assert.False(CBool(CallPrivate(main, "creatAllScript")))
-            Assert.Contains("""Fill"" in Device 1", shown)
-        Finally
-            If answer IsNot Nothing Then answer.Dispose()
-            main.Dispose()
-        End Try
+            Assert.Contains("""Fill"" in Device 1", messages.Last())
+        End Using
     End Sub
 
 End Class

@@ -1,13 +1,8 @@
-Imports System.Reflection
-
 Public Class StartTests
 
     <Fact>
     Public Sub StartOpensMainWindowWithFiveDeviceWindows()
-        Dim app As New PC_Utility.My.MyApplication()
-        CallPrivate(app, "OnCreateMainForm")
-        Dim main As frmPCUtility = CType(GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app), frmPCUtility)
-        main.Show()
+        Dim main As frmPCUtility = StartMain()
         Try
             Assert.Equal("PC Utility", main.Text)
             Assert.True(main.IsMdiContainer)
@@ -19,6 +14,47 @@ Public Class StartTests
             Next
         Finally
             main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheWindowSavesTheCurrentStateMachine()
+        Dim oldDir As String = EnterScratchFolder()
+        Try
+            Dim main As frmPCUtility = StartMain()
+            main.NewToolStripMenuItem.PerformClick()
+            Dim action As Dataweb.NShape.Shape = main.ProjectNShape.Repository.GetTemplate("Action").CreateShape()
+            main.frmDevice(0).DisplayNshape.InsertShape(action)
+            action.Tag = "WriteReg(40001) = 1"
+            main.Close()
+            Assert.Contains(String.Join(Environment.NewLine, action.Id, "****", "WriteReg(40001) = 1"), IO.File.ReadAllText("Garneza_Cur.scr"))
+
+            main = StartMain()
+            main.frmDevice(0).Show()
+            Dim shapes = main.frmDevice(0).DisplayNshape.Diagram.Shapes
+            Assert.Equal(1, shapes.Count)
+            Assert.Equal(action.Id, shapes(0).Id)
+            main.Close()
+        Finally
+            LeaveScratchFolder(oldDir)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WindowsMenuTilesTheDeviceWindows()
+        Dim oldDir As String = EnterScratchFolder()
+        Dim main As frmPCUtility = StartMain()
+        Try
+            main.NewToolStripMenuItem.PerformClick()
+            main.VerticalTitleToolStripMenuItem.PerformClick()
+            Assert.Equal(1, main.frmDevice.Select(Function(f) f.Top).Distinct().Count())
+            Assert.Equal(5, main.frmDevice.Select(Function(f) f.Left).Distinct().Count())
+            main.HorizontlTitleToolStripMenuItem.PerformClick()
+            Assert.Equal(5, main.frmDevice.Select(Function(f) f.Top).Distinct().Count())
+            Assert.Equal(1, main.frmDevice.Select(Function(f) f.Left).Distinct().Count())
+        Finally
+            main.Close()
+            LeaveScratchFolder(oldDir)
         End Try
     End Sub
 
