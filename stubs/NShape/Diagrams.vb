@@ -147,87 +147,55 @@ Namespace Dataweb.NShape
 
     ''' <summary>The line styles of a design, by name; each name is one shared instance.</summary>
     Public Class LineStyleCollection
-        Implements IEnumerable(Of LineStyle)
-
-        Private ReadOnly items As New Dictionary(Of String, LineStyle)
-
-        Default Public ReadOnly Property Item(name As String) As LineStyle
-            Get
-                Return items(name)
-            End Get
-        End Property
+        Inherits System.Collections.ObjectModel.KeyedCollection(Of String, LineStyle)
 
         Public ReadOnly Property Normal As LineStyle
             Get
-                Return items("Normal")
+                Return Item("Normal")
             End Get
         End Property
 
         Public ReadOnly Property Thick As LineStyle
             Get
-                Return items("Thick")
+                Return Item("Thick")
             End Get
         End Property
 
-        Friend Sub Add(style As LineStyle)
-            items(style.Name) = style
-        End Sub
-
-        Public Function GetEnumerator() As IEnumerator(Of LineStyle) Implements IEnumerable(Of LineStyle).GetEnumerator
-            Return items.Values.GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorUntyped() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-            Return items.Values.GetEnumerator()
+        Protected Overrides Function GetKeyForItem(style As LineStyle) As String
+            Return style.Name
         End Function
     End Class
 
     ''' <summary>The fill styles of a design, by name; each name is one shared instance.</summary>
     Public Class FillStyleCollection
-        Implements IEnumerable(Of FillStyle)
-
-        Private ReadOnly items As New Dictionary(Of String, FillStyle)
-
-        Default Public ReadOnly Property Item(name As String) As FillStyle
-            Get
-                Return items(name)
-            End Get
-        End Property
+        Inherits System.Collections.ObjectModel.KeyedCollection(Of String, FillStyle)
 
         Public ReadOnly Property Black As FillStyle
             Get
-                Return items("Black")
+                Return Item("Black")
             End Get
         End Property
 
         Public ReadOnly Property Red As FillStyle
             Get
-                Return items("Red")
+                Return Item("Red")
             End Get
         End Property
 
         Public ReadOnly Property Yellow As FillStyle
             Get
-                Return items("Yellow")
+                Return Item("Yellow")
             End Get
         End Property
 
         Public ReadOnly Property Green As FillStyle
             Get
-                Return items("Green")
+                Return Item("Green")
             End Get
         End Property
 
-        Friend Sub Add(style As FillStyle)
-            items(style.Name) = style
-        End Sub
-
-        Public Function GetEnumerator() As IEnumerator(Of FillStyle) Implements IEnumerable(Of FillStyle).GetEnumerator
-            Return items.Values.GetEnumerator()
-        End Function
-
-        Private Function GetEnumeratorUntyped() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
-            Return items.Values.GetEnumerator()
+        Protected Overrides Function GetKeyForItem(style As FillStyle) As String
+            Return style.Name
         End Function
     End Class
 
