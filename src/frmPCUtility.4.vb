@@ -54,7 +54,7 @@ Partial Public Class frmPCUtility
         End If
     End Sub
 
-    Private Sub frmPCUtility_FormClosed(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPCUtility_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         closed_App()
     End Sub
 
