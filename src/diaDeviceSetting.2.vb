@@ -1324,6 +1324,7 @@ Partial Public Class diaDeviceSetting
                 ' if the confirmation fails. It is set again unconditionally at the end.
                 frmMonitorReg.changed = True
                 frmFaultInput.changed = True
+                frmWarning.changed = True
 
                 'SEND CONFIRMATION COMMAND
                 regs2(0) = &HFFFFS
@@ -1395,6 +1396,7 @@ Partial Public Class diaDeviceSetting
         myParent.menuItemComOnline.Visible = True
         frmMonitorReg.changed = True
         frmFaultInput.changed = True
+        frmWarning.changed = True
 
     End Sub
 End Class

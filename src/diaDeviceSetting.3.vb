@@ -41,6 +41,9 @@ Partial Public Class diaDeviceSetting
     Private Sub diaDeviceSetting_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         myHideForm()
         myParent.menuItemComOnline.Visible = True
+        frmMonitorReg.changed = True
+        frmFaultInput.changed = True
+        frmWarning.changed = True
         If myParent.DeviceComPort Is Nothing Then
             If myParent.DeviceComPort_Is_open = False Then
                 myParent.DeviceComPort = CStr(cmbComPort.SelectedItem)

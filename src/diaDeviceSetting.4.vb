@@ -237,6 +237,7 @@ Partial Public Class diaDeviceSetting
         'usually global changes, for easy process, it will be global overlap others
         frmMonitorReg.changed = True
         frmFaultInput.changed = True
+        frmWarning.changed = True
 
     End Sub
 

@@ -217,6 +217,7 @@ Partial Public Class frmPCUtility
 
                 frmMonitorReg.changed = True
                 frmFaultInput.changed = True
+                frmWarning.changed = True
 
                 Dim ReturnInt As Integer = CreateConnectionArray()
                 If ReturnInt < 0 Then

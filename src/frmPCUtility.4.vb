@@ -27,7 +27,7 @@ Partial Public Class frmPCUtility
                             parentShape.SetCaptionText(0, Text4ResumeDisplay(j))
                         End If
                     End If
-                ElseIf sh.Template.ToString.Equals("Delay") Then
+                ElseIf sh.Template.ToString.Equals("Delay") AndAlso Text4ResumeDisplay(j) IsNot Nothing Then
                     parentShape.SetCaptionText(0, Text4ResumeDisplay(j))
                 End If
             End If
@@ -46,8 +46,8 @@ Partial Public Class frmPCUtility
                     If MsgBox("Do you want to save State Machine?", MsgBoxStyle.YesNo, "Store State machine") = MsgBoxResult.Yes Then
                         ProjectNShape.Repository.SaveChanges()
                         StoreScriptTag_toFile(ProjectNShape.Name & ".scr")
-                        My.Computer.FileSystem.CopyFile(FileName4StateMachine, "Garneza_Cur.nspj", True)
-                        My.Computer.FileSystem.CopyFile(FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) & ".scr", "Garneza_Cur.scr", True)
+                        CopyFile(FileName4StateMachine, "Garneza_Cur.nspj")
+                        CopyFile(FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) & ".scr", "Garneza_Cur.scr")
                     End If
                 End If
             End If
@@ -89,6 +89,9 @@ Partial Public Class frmPCUtility
         ProjectNShape.LibrarySearchPaths.Add(XmlStore1.DirectoryName)
         ProjectNShape.AutoLoadLibraries = True
         ProjectNShape.Open()
+        For i As Integer = 4 To 0 Step -1
+            frmDevice(i).Show()
+        Next
         resumeScriptTag_frmFile("Garneza_Cur.scr")
         setSecurity_init()
 
@@ -489,12 +492,12 @@ Partial Public Class frmPCUtility
                 StoreScriptTag_toFile(ProjectNShape.Name & ".scr")
                 If (ProjectNShape.Name.Equals(FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5))) Then
                 Else
-                    My.Computer.FileSystem.CopyFile(ProjectNShape.Name + XmlStore1.FileExtension, FileName4StateMachine, True)
-                    My.Computer.FileSystem.CopyFile(ProjectNShape.Name + ".scr", FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) & ".scr", True)
+                    CopyFile(ProjectNShape.Name + XmlStore1.FileExtension, FileName4StateMachine)
+                    CopyFile(ProjectNShape.Name + ".scr", FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) & ".scr")
 
                     Try
-                        My.Computer.FileSystem.CopyFile(ProjectNShape.Name & ".scr", "Garneza_Cur.scr", True)
-                        My.Computer.FileSystem.CopyFile(FileName4StateMachine, "Garneza_Cur.nspj", True)
+                        CopyFile(ProjectNShape.Name & ".scr", "Garneza_Cur.scr")
+                        CopyFile(FileName4StateMachine, "Garneza_Cur.nspj")
                     Catch sb As Exception
                     End Try
                     If OriginalFileName_temp <> vbNullString Then
@@ -542,9 +545,21 @@ Partial Public Class frmPCUtility
                 ProjectNShape.Repository.SaveChanges()
                 StoreScriptTag_toFile(ProjectNShape.Name & ".scr")
                 EntireStateMachine_Modified = False
-                My.Computer.FileSystem.CopyFile(ProjectNShape.Name & ".scr", "Garneza_Cur.scr", True)
-                My.Computer.FileSystem.CopyFile(FileName4StateMachine, "Garneza_Cur.nspj", True)
+                CopyFile(ProjectNShape.Name + XmlStore1.FileExtension, FileName4StateMachine)
+                CopyFile(ProjectNShape.Name + ".scr", FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) & ".scr")
+                CopyFile(ProjectNShape.Name & ".scr", "Garneza_Cur.scr")
+                CopyFile(FileName4StateMachine, "Garneza_Cur.nspj")
             End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Copies source over destination, unless both name the same file: a file copied onto itself
+    ''' is emptied.
+    ''' </summary>
+    Private Sub CopyFile(ByVal source As String, ByVal destination As String)
+        If Not IO.Path.GetFullPath(source).Equals(IO.Path.GetFullPath(destination)) Then
+            My.Computer.FileSystem.CopyFile(source, destination, True)
         End If
     End Sub
 End Class

@@ -75,8 +75,8 @@ Partial Public Class frmPCUtility
                     ' extension, dot included. When the project name differs from the rest, the
                     ' store file and the .scr file just written under the project name are copied
                     ' over the chosen name.
-                    My.Computer.FileSystem.CopyFile(ProjectNShape.Name + XmlStore1.FileExtension, FileName4StateMachine, True)
-                    My.Computer.FileSystem.CopyFile(ProjectNShape.Name + ".scr", FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) + ".scr", True)
+                    CopyFile(ProjectNShape.Name + XmlStore1.FileExtension, FileName4StateMachine)
+                    CopyFile(ProjectNShape.Name + ".scr", FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) + ".scr")
 
                 End If
             End If

@@ -1,4 +1,8 @@
 Public Class frmWarning
+    ''' <summary>
+    ''' Shared, so the main window sets it through the class; the next tick clears it and rebuilds.
+    ''' </summary>
+    Public Shared changed As Boolean = False
     Dim myParant As frmPCUtility
     ''' <summary>
     ''' Five devices by 32 inputs, since the array bounds (4, 31) are inclusive.
@@ -22,6 +26,9 @@ Public Class frmWarning
     Private Sub frmWarning_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim grpWarning() As GroupBox = {grpDevice1Warning, grpDevice2Warning, grpDevice3Warning, grpDevice4Warning, grpDevice5Warning}
         Dim qty As Integer
+        For Each grp As GroupBox In grpWarning
+            grp.Controls.Clear()
+        Next
         For i As Integer = 0 To myParant.ConFigDevice.DeviceQty - 1
             qty = IIf(i < 4, myParant.ConFigDevice.WarningQty_1to4, myParant.ConFigDevice.WarningQty_5)
             For i2 As Integer = 0 To qty - 1
@@ -36,6 +43,10 @@ Public Class frmWarning
         Next
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        If changed Then
+            changed = False
+            frmWarning_Load(Me, EventArgs.Empty)
+        End If
         For i As Integer = 0 To myParant.ConFigDevice.DeviceQty - 1
             ' The fifth device, index 4, uses its own warning count.
             If (i < 4) Then

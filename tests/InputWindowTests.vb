@@ -7,8 +7,8 @@ Public Class InputWindowTests
     Private ReadOnly main As frmPCUtility = StartMain()
 
     Public Sub New()
-        ' Drop what Load read from a Garneza_Cur.dcfg in the folder; each test sets its own.
-        main.ConFigDevice = New ConFigDeviceStru()
+        ' Drop what Load read from a Garneza_Cur.dcfg in the folder; each test starts from these.
+        main.ConFigDevice = SampleDeviceSettings()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -20,56 +20,66 @@ Public Class InputWindowTests
         Return main.MdiChildren.OfType(Of T)().Single()
     End Function
 
+    ' Changes the settings in Devices Settings and closes it with its X, in a scratch folder whose
+    ' Garneza_Cur.dcfg (which the dialog loads, and writes on closing) holds the current ones.
+    Private Sub ChangeSettings(change As Action(Of diaDeviceSetting))
+        Dim oldDir As String = EnterScratchFolder()
+        Try
+            Using fs As New IO.FileStream("Garneza_Cur.dcfg", IO.FileMode.Create)
+                Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(fs, main.ConFigDevice)
+            End Using
+            CallPrivate(main, "DevicesSettingsToolStripMenuItem_Click", main, EventArgs.Empty)
+            change(main.diaDeviceConfig)
+            main.diaDeviceConfig.Close()
+        Finally
+            LeaveScratchFolder(oldDir)
+        End Try
+    End Sub
+
     Private Shared Function Boxes(grp As GroupBox) As CheckBox()
         Return grp.Controls.OfType(Of CheckBox)().ToArray()
     End Function
 
     <Fact>
     Public Sub FaultWindowMakesNamedBoxesThatSetInputsAndRebuildsOnChange()
-        main.ConFigDevice.DeviceQty = 5
-        main.ConFigDevice.FaultQty_1to4 = 2
-        main.ConFigDevice.Fault1Name1_1to4 = "Overheat"
-        main.ConFigDevice.Fault1Name2_1to4 = "Overload"
-        main.ConFigDevice.FaultQty_5 = 1
-        main.ConFigDevice.Fault1Name1_5 = "Door"
-        main.ConFigDevice.DinQty_1to4 = 1
-        main.ConFigDevice.Din1Name_1to4 = "Start"
         Dim frm As frmFaultInput = OpenChild(Of frmFaultInput)("FaultInputsToolStripMenuItem_Click")
-        Assert.Equal({"Overheat", "Overload"}, Boxes(frm.grpDevice2Fault).Select(Function(c) c.Text))
+        Assert.Equal({"Heat", "Load"}, Boxes(frm.grpDevice2Fault).Select(Function(c) c.Text))
         Assert.Equal({"Door"}, Boxes(frm.grpDevice5Fault).Select(Function(c) c.Text))
-        Assert.Equal({"Start"}, Boxes(frm.grpDevice3Discrete).Select(Function(c) c.Text))
-        Assert.Empty(Boxes(frm.grpDevice5Discrete))
+        Assert.Equal({"A", "B", "C", "D"}, Boxes(frm.grpDevice3Discrete).Select(Function(c) c.Text))
+        Assert.Equal({"Key"}, Boxes(frm.grpDevice5Discrete).Select(Function(c) c.Text))
 
         Boxes(frm.grpDevice2Fault)(1).Checked = True
         Boxes(frm.grpDevice3Discrete)(0).Checked = True
         Assert.True(main.FaultInput_g(1, 1))
         Assert.True(main.DigitalInput_g(2, 0))
 
-        ' A settings change raises the flag; the window's next tick rebuilds its boxes.
-        main.ConFigDevice.FaultQty_1to4 = 3
-        main.ConFigDevice.Fault1Name3_1to4 = "Pressure"
-        frmFaultInput.changed = True
+        ' Closing Devices Settings applies the change; the window's next tick rebuilds its boxes.
+        ChangeSettings(Sub(dia)
+                           dia.cmbFaultQty_1to4.SelectedIndex = 3
+                           dia.txtFault3_1to4.Text = "Pressure"
+                       End Sub)
         CallPrivate(frm, "Timer1_Tick", frm, EventArgs.Empty)
-        Assert.Equal({"Overheat", "Overload", "Pressure"}, Boxes(frm.grpDevice1Fault).Select(Function(c) c.Text))
+        Assert.Equal({"Heat", "Load", "Pressure"}, Boxes(frm.grpDevice1Fault).Select(Function(c) c.Text))
         Assert.True(Boxes(frm.grpDevice2Fault)(1).Checked)
     End Sub
 
     <Fact>
-    Public Sub WarningWindowMakesNamedBoxesThatSetInputs()
-        main.ConFigDevice.DeviceQty = 5
-        main.ConFigDevice.WarningQty_1to4 = 1
-        main.ConFigDevice.Warning1Name1_1to4 = "Low oil"
-        main.ConFigDevice.WarningQty_5 = 2
-        main.ConFigDevice.Warning1Name2_5 = "Fan"
+    Public Sub WarningWindowMakesNamedBoxesThatSetInputsAndRebuildsOnChange()
         Dim frm As frmWarning = OpenChild(Of frmWarning)("WarningInputsToolStripMenuItem_Click")
-        Assert.Equal({"Low oil"}, Boxes(frm.grpDevice4Warning).Select(Function(c) c.Text))
-        Dim dev5 As CheckBox() = Boxes(frm.grpDevice5Warning)
-        Assert.Equal(2, dev5.Length)
-        Assert.Equal("Fan", dev5(1).Text)
+        Assert.Equal({"Oil"}, Boxes(frm.grpDevice4Warning).Select(Function(c) c.Text))
+        Assert.Equal({"Fan", "Dust"}, Boxes(frm.grpDevice5Warning).Select(Function(c) c.Text))
 
-        dev5(1).Checked = True
+        Boxes(frm.grpDevice5Warning)(1).Checked = True
         Assert.True(main.WarningInput_g(4, 1))
         Assert.False(main.WarningInput_g(4, 0))
+
+        ChangeSettings(Sub(dia)
+                           dia.cmbWarningQty_5.SelectedIndex = 3
+                           dia.txtWarning3_5.Text = "Smoke"
+                       End Sub)
+        CallPrivate(frm, "Timer1_Tick", frm, EventArgs.Empty)
+        Assert.Equal({"Fan", "Dust", "Smoke"}, Boxes(frm.grpDevice5Warning).Select(Function(c) c.Text))
+        Assert.True(Boxes(frm.grpDevice5Warning)(1).Checked)
     End Sub
 
     <Fact>

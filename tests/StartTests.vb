@@ -9,7 +9,7 @@ Public Class StartTests
             For i As Integer = 0 To 4
                 Assert.Equal("Device " & (i + 1), main.frmDevice(i).Text)
                 Assert.Same(main, main.frmDevice(i).MdiParent)
-                main.frmDevice(i).Show()
+                Assert.True(main.frmDevice(i).Visible)
                 Assert.NotNull(main.frmDevice(i).DisplayNshape.Diagram)
             Next
         Finally
@@ -18,22 +18,29 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub ClosingTheWindowSavesTheCurrentStateMachine()
+    Public Sub SavingAndClosingKeepTheCurrentStateMachine()
         Dim oldDir As String = EnterScratchFolder()
         Try
             Dim main As frmPCUtility = StartMain()
             main.NewToolStripMenuItem.PerformClick()
+            main.frmDevice(0).DisplayNshape.InsertShape(main.ProjectNShape.Repository.GetTemplate("Delay").CreateShape())
+            ' With no file yet, Save asks for one.
+            AnswerFileDialog(IO.Path.Combine(Environment.CurrentDirectory, "a.nspj"))
+            CallPrivate(main, "SaveToolStripMenuItem_Click", main, EventArgs.Empty)
             Dim action As Dataweb.NShape.Shape = main.ProjectNShape.Repository.GetTemplate("Action").CreateShape()
-            main.frmDevice(0).DisplayNshape.InsertShape(action)
+            main.frmDevice(1).DisplayNshape.InsertShape(action)
             action.Tag = "WriteReg(40001) = 1"
+            CallPrivate(main, "SaveToolStripMenuItem_Click", main, EventArgs.Empty)
+            Dim saved As String = String.Join(Environment.NewLine, action.Id, "****", "WriteReg(40001) = 1")
+            Assert.Contains(saved, IO.File.ReadAllText("a.scr"))
             main.Close()
-            Assert.Contains(String.Join(Environment.NewLine, action.Id, "****", "WriteReg(40001) = 1"), IO.File.ReadAllText("Garneza_Cur.scr"))
+            Assert.Contains(saved, IO.File.ReadAllText("Garneza_Cur.scr"))
 
+            ' The next start shows the diagrams with their scripts, the Delay with its caption.
             main = StartMain()
-            main.frmDevice(0).Show()
-            Dim shapes = main.frmDevice(0).DisplayNshape.Diagram.Shapes
-            Assert.Equal(1, shapes.Count)
-            Assert.Equal(action.Id, shapes(0).Id)
+            Dim delay As Dataweb.NShape.Shape = main.frmDevice(0).DisplayNshape.Diagram.Shapes(0)
+            Assert.Equal("Delay", CType(delay, Dataweb.NShape.Advanced.ICaptionedShape).GetCaptionText(0))
+            Assert.Equal("WriteReg(40001) = 1" & vbCrLf, main.frmDevice(1).DisplayNshape.Diagram.Shapes(0).Tag)
             main.Close()
         Finally
             LeaveScratchFolder(oldDir)
