@@ -46,6 +46,8 @@ Partial Public Class frmPCUtility
                     If MsgBox("Do you want to save State Machine?", MsgBoxStyle.YesNo, "Store State machine") = MsgBoxResult.Yes Then
                         ProjectNShape.Repository.SaveChanges()
                         StoreScriptTag_toFile(ProjectNShape.Name & ".scr")
+                        CopyFile(ProjectNShape.Name + XmlStore1.FileExtension, FileName4StateMachine)
+                        CopyFile(ProjectNShape.Name + ".scr", FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) & ".scr")
                         CopyFile(FileName4StateMachine, "Garneza_Cur.nspj")
                         CopyFile(FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) & ".scr", "Garneza_Cur.scr")
                     End If
