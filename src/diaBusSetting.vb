@@ -25,9 +25,9 @@ Public Class diaBusSetting
 
         Dim f As ProgressDialog
 
-        If (SerialPort1.IsOpen) Then
+        If (myParent.DeviceComPort_Is_open) Then
             Need_Init_Modbus = True
-            SerialPort1.Close()
+            myParent.ModbusCtrl.Close()
         End If
 
         Try
@@ -41,6 +41,7 @@ Public Class diaBusSetting
             SerialPort1.DiscardInBuffer()
         Catch ex As Exception
             MsgBox(cmbComPort.SelectedItem & " has problem, please choose other one", MsgBoxStyle.Information, "COM Port Open Error")
+            If (Need_Init_Modbus) Then myParent.ModbusCtrl.Open()
             Return
         End Try
 
@@ -367,7 +368,7 @@ Public Class diaBusSetting
     End Sub
 
     Private Sub diaBusSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim fs As FileStream
+        Dim fs As FileStream = Nothing
         Dim formatter As BinaryFormatter
         Try
             fs = New FileStream("Garneza_Cur.bcfg", FileMode.Open, FileAccess.Read)
@@ -376,6 +377,9 @@ Public Class diaBusSetting
             Param2Form()
             fs.Close()
         Catch ex As Exception
+            If (fs IsNot Nothing) Then
+                fs.Close()
+            End If
             ConfigData.Uart1BaudRate = 3
             ConfigData.Uart1Parity = 0
             ConfigData.Uart1StopBit = 0
