@@ -126,7 +126,7 @@ Partial Public Class diaDeviceSetting
 				txtModbusID2.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
 			Else ' Check modbus ID2
 				' Make sure modbus ID2 is different from ID1
-				If CInt(txtModbusID1.Text) = CInt(txtModbusID2.Text) Then
+				If OtherModbusID(txtModbusID1.Text) = CInt(txtModbusID2.Text) Then
 					MsgBox("Modbus ID2 is equal to Modbus ID1, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
 					txtModbusID2.SelectAll()
 					txtModbusID2.Focus()
@@ -160,14 +160,14 @@ Partial Public Class diaDeviceSetting
 				txtModbusID3.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
 			Else ' Check modbus ID3
 				' Make sure modbus ID3 is different from ID2
-				If CInt(txtModbusID2.Text) = CInt(txtModbusID3.Text) Then
+				If OtherModbusID(txtModbusID2.Text) = CInt(txtModbusID3.Text) Then
 					MsgBox("Modbus ID3 is equal to Modbus ID2, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
 					txtModbusID3.SelectAll()
 					txtModbusID3.Focus()
 					txtModbusID3.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
 				Else ' Check modbus ID3
 					' Make sure modbus ID3 is different from ID1
-					If CInt(txtModbusID1.Text) = CInt(txtModbusID3.Text) Then
+					If OtherModbusID(txtModbusID1.Text) = CInt(txtModbusID3.Text) Then
 						MsgBox("Modbus ID3 is equal to Modbus ID1, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
 						txtModbusID3.SelectAll()
 						txtModbusID3.Focus()
@@ -198,21 +198,21 @@ Partial Public Class diaDeviceSetting
 				txtModbusID4.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
 			Else ' Check modbus ID4
 				' Make sure modbus ID4 is different from ID3
-				If CInt(txtModbusID3.Text) = CInt(txtModbusID4.Text) Then
+				If OtherModbusID(txtModbusID3.Text) = CInt(txtModbusID4.Text) Then
 					MsgBox("Modbus ID4 is equal to Modbus ID3, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
 					txtModbusID4.SelectAll()
 					txtModbusID4.Focus()
 					txtModbusID4.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
 				Else ' Check modbus ID4
 					' Make sure modbus ID4 is different from ID2
-					If CInt(txtModbusID2.Text) = CInt(txtModbusID4.Text) Then
+					If OtherModbusID(txtModbusID2.Text) = CInt(txtModbusID4.Text) Then
 						MsgBox("Modbus ID4 is equal to Modbus ID2, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
 						txtModbusID4.SelectAll()
 						txtModbusID4.Focus()
 						txtModbusID4.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
 					Else ' Check modbus ID4
 						' Make sure modbus ID4 is different from ID1
-						If CInt(txtModbusID1.Text) = CInt(txtModbusID4.Text) Then
+						If OtherModbusID(txtModbusID1.Text) = CInt(txtModbusID4.Text) Then
 							MsgBox("Modbus ID4 is equal to Modbus ID1, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
 							txtModbusID4.SelectAll()
 							txtModbusID4.Focus()
@@ -247,28 +247,28 @@ Partial Public Class diaDeviceSetting
         txtModbusID5.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
       Else ' Check modbus ID5
         ' Make sure modbus ID5 is different from ID4
-        If CInt(txtModbusID4.Text) = CInt(txtModbusID5.Text) Then
+        If OtherModbusID(txtModbusID4.Text) = CInt(txtModbusID5.Text) Then
           MsgBox("Modbus ID5 is equal to Modbus ID4, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
           txtModbusID5.SelectAll()
           txtModbusID5.Focus()
           txtModbusID5.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
         Else ' Check modbus ID5
           ' Make sure modbus ID5 is different from ID3
-          If CInt(txtModbusID3.Text) = CInt(txtModbusID5.Text) Then
+          If OtherModbusID(txtModbusID3.Text) = CInt(txtModbusID5.Text) Then
             MsgBox("Modbus ID5 is equal to Modbus ID3, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
             txtModbusID5.SelectAll()
             txtModbusID5.Focus()
             txtModbusID5.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
           Else ' Check modbus ID5
             ' Make sure modbus ID5 is different from ID2
-            If CInt(txtModbusID2.Text) = CInt(txtModbusID5.Text) Then
+            If OtherModbusID(txtModbusID2.Text) = CInt(txtModbusID5.Text) Then
               MsgBox("Modbus ID5 is equal to Modbus ID2, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
               txtModbusID5.SelectAll()
               txtModbusID5.Focus()
               txtModbusID5.BackColor = System.Drawing.Color.Yellow ' make backgroung change to Yellow if input is error
             Else ' Check modbus ID5
               ' Make sure modbus ID5 is different from ID1
-              If CInt(txtModbusID1.Text) = CInt(txtModbusID5.Text) Then
+              If OtherModbusID(txtModbusID1.Text) = CInt(txtModbusID5.Text) Then
                 MsgBox("Modbus ID5 is equal to Modbus ID1, Please use different number ", MsgBoxStyle.OkOnly, "Mod bus ID")
                 txtModbusID5.SelectAll()
                 txtModbusID5.Focus()
@@ -282,6 +282,13 @@ Partial Public Class diaDeviceSetting
       End If
     End If
   End Sub
+
+	' Returns the number in another ID box, or -1 when its text is not a number, so it matches no ID.
+	Private Function OtherModbusID(ByVal t As String) As Integer
+		Dim n As Integer
+		If Integer.TryParse(Trim(t), n) Then Return n
+		Return -1
+	End Function
 
 	Private Sub txtWatchdogPeriods_1to4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtWatchdogPeriods_1to4.Validating
 		' The pattern allows up to five digits after leading zeros, so 65536 to 99999 pass here
