@@ -42,28 +42,29 @@ Partial Public Class diaDeviceSetting
         ' boxes above the chosen count with "N/A". A box showing "N/A" never replaces a remembered
         ' value. So lowering the count from 5 to 2 and raising it back to 5 brings ranges 3 to 5
         ' back with their earlier addresses instead of defaults. An empty box is copied as it is,
-        ' and later counts as nothing remembered.
-        bakHoldingStart1_5 = IIf(txtHoldingStart1_5.Text <> "N/A", txtHoldingStart1_5.Text, bakHoldingStart1_5)
-        bakHoldingStart2_5 = IIf(txtHoldingStart2_5.Text <> "N/A", txtHoldingStart2_5.Text, bakHoldingStart2_5)
-        bakHoldingStart3_5 = IIf(txtHoldingStart3_5.Text <> "N/A", txtHoldingStart3_5.Text, bakHoldingStart3_5)
-        bakHoldingStart4_5 = IIf(txtHoldingStart4_5.Text <> "N/A", txtHoldingStart4_5.Text, bakHoldingStart4_5)
-        bakHoldingStart5_5 = IIf(txtHoldingStart5_5.Text <> "N/A", txtHoldingStart5_5.Text, bakHoldingStart5_5)
-        bakHoldingStart6_5 = IIf(txtHoldingStart6_5.Text <> "N/A", txtHoldingStart6_5.Text, bakHoldingStart6_5)
-        bakHoldingStart7_5 = IIf(txtHoldingStart7_5.Text <> "N/A", txtHoldingStart7_5.Text, bakHoldingStart7_5)
-        bakHoldingStart8_5 = IIf(txtHoldingStart8_5.Text <> "N/A", txtHoldingStart8_5.Text, bakHoldingStart8_5)
-        bakHoldingStart9_5 = IIf(txtHoldingStart9_5.Text <> "N/A", txtHoldingStart9_5.Text, bakHoldingStart9_5)
-        bakHoldingStart10_5 = IIf(txtHoldingStart10_5.Text <> "N/A", txtHoldingStart10_5.Text, bakHoldingStart10_5)
+        ' and later counts as nothing remembered. Text that CUInt cannot convert is remembered as
+        ' an empty string, so it gets a default too.
+        bakHoldingStart1_5 = CapturedAddressText(txtHoldingStart1_5.Text, bakHoldingStart1_5)
+        bakHoldingStart2_5 = CapturedAddressText(txtHoldingStart2_5.Text, bakHoldingStart2_5)
+        bakHoldingStart3_5 = CapturedAddressText(txtHoldingStart3_5.Text, bakHoldingStart3_5)
+        bakHoldingStart4_5 = CapturedAddressText(txtHoldingStart4_5.Text, bakHoldingStart4_5)
+        bakHoldingStart5_5 = CapturedAddressText(txtHoldingStart5_5.Text, bakHoldingStart5_5)
+        bakHoldingStart6_5 = CapturedAddressText(txtHoldingStart6_5.Text, bakHoldingStart6_5)
+        bakHoldingStart7_5 = CapturedAddressText(txtHoldingStart7_5.Text, bakHoldingStart7_5)
+        bakHoldingStart8_5 = CapturedAddressText(txtHoldingStart8_5.Text, bakHoldingStart8_5)
+        bakHoldingStart9_5 = CapturedAddressText(txtHoldingStart9_5.Text, bakHoldingStart9_5)
+        bakHoldingStart10_5 = CapturedAddressText(txtHoldingStart10_5.Text, bakHoldingStart10_5)
 
-        bakHoldingEnd1_5 = IIf(txtHoldingEnd1_5.Text <> "N/A", txtHoldingEnd1_5.Text, bakHoldingEnd1_5)
-        bakHoldingEnd2_5 = IIf(txtHoldingEnd2_5.Text <> "N/A", txtHoldingEnd2_5.Text, bakHoldingEnd2_5)
-        bakHoldingEnd3_5 = IIf(txtHoldingEnd3_5.Text <> "N/A", txtHoldingEnd3_5.Text, bakHoldingEnd3_5)
-        bakHoldingEnd4_5 = IIf(txtHoldingEnd4_5.Text <> "N/A", txtHoldingEnd4_5.Text, bakHoldingEnd4_5)
-        bakHoldingEnd5_5 = IIf(txtHoldingEnd5_5.Text <> "N/A", txtHoldingEnd5_5.Text, bakHoldingEnd5_5)
-        bakHoldingEnd6_5 = IIf(txtHoldingEnd6_5.Text <> "N/A", txtHoldingEnd6_5.Text, bakHoldingEnd6_5)
-        bakHoldingEnd7_5 = IIf(txtHoldingEnd7_5.Text <> "N/A", txtHoldingEnd7_5.Text, bakHoldingEnd7_5)
-        bakHoldingEnd8_5 = IIf(txtHoldingEnd8_5.Text <> "N/A", txtHoldingEnd8_5.Text, bakHoldingEnd8_5)
-        bakHoldingEnd9_5 = IIf(txtHoldingEnd9_5.Text <> "N/A", txtHoldingEnd9_5.Text, bakHoldingEnd9_5)
-        bakHoldingEnd10_5 = IIf(txtHoldingEnd10_5.Text <> "N/A", txtHoldingEnd10_5.Text, bakHoldingEnd10_5)
+        bakHoldingEnd1_5 = CapturedAddressText(txtHoldingEnd1_5.Text, bakHoldingEnd1_5)
+        bakHoldingEnd2_5 = CapturedAddressText(txtHoldingEnd2_5.Text, bakHoldingEnd2_5)
+        bakHoldingEnd3_5 = CapturedAddressText(txtHoldingEnd3_5.Text, bakHoldingEnd3_5)
+        bakHoldingEnd4_5 = CapturedAddressText(txtHoldingEnd4_5.Text, bakHoldingEnd4_5)
+        bakHoldingEnd5_5 = CapturedAddressText(txtHoldingEnd5_5.Text, bakHoldingEnd5_5)
+        bakHoldingEnd6_5 = CapturedAddressText(txtHoldingEnd6_5.Text, bakHoldingEnd6_5)
+        bakHoldingEnd7_5 = CapturedAddressText(txtHoldingEnd7_5.Text, bakHoldingEnd7_5)
+        bakHoldingEnd8_5 = CapturedAddressText(txtHoldingEnd8_5.Text, bakHoldingEnd8_5)
+        bakHoldingEnd9_5 = CapturedAddressText(txtHoldingEnd9_5.Text, bakHoldingEnd9_5)
+        bakHoldingEnd10_5 = CapturedAddressText(txtHoldingEnd10_5.Text, bakHoldingEnd10_5)
 
         ' The selected index is the number of ranges in use. Index n enables pairs 1 to n and
         ' blanks n+1 to 10, so the combo items must stay in order from zero to ten. With no
@@ -224,7 +225,7 @@ Partial Public Class diaDeviceSetting
                 ' 1 gives range 2 a default of 40105 to 40110. The start/end pairs must stay in
                 ' ascending order: reading a box before this case fills it would chain from
                 ' whatever text it showed before. CUInt throws if that text cannot be converted to
-                ' a number, such as a word remembered in the previous end box.
+                ' a number, so the snapshot above never remembers such text.
                 If bakHoldingStart2_5 = "N/A" OrElse Trim$(bakHoldingStart2_5) = "" Then
                     txtHoldingStart2_5.Text = CStr(CUInt(txtHoldingEnd1_5.Text) + 5)
                 Else
@@ -1054,9 +1055,8 @@ Partial Public Class diaDeviceSetting
         ' are not written here and keep whatever an earlier call stored in them. Index 0 of both
         ' arrays is never written by this handler, because ranges are numbered 1 to 10.
         If Not txtHoldingStart1_5.Text = "N/A" Then
-            ' CInt throws on text it cannot convert, for example a non-numeric address restored
-            ' from memory into range 1. The first such box stops the copy, and later slots stay
-            ' unwritten, while the boxes themselves have already been updated by the case above.
+            ' The capture step remembers only text that converts to a non-negative Integer, so a
+            ' box restored from memory always converts here.
             SegWriteAddrStart_5(1) = CInt(txtHoldingStart1_5.Text)
         End If
         If Not txtHoldingStart2_5.Text = "N/A" Then
