@@ -37,30 +37,30 @@ Partial Public Class diaDeviceSetting
         ' box reading "N/A" leaves its remembered value alone, so a range hidden by lowering the
         ' count comes back with the same numbers when the count is raised again. Any other text
         ' replaces the remembered value, and that includes an empty or all-space box, which later
-        ' counts as missing and gets a default. IIf evaluates both branches, which is harmless
-        ' here because both are plain property reads.
-        strDiscreteStart1_5 = IIf(txtDiscreteStart1_5.Text <> "N/A", txtDiscreteStart1_5.Text, strDiscreteStart1_5)
-        strDiscreteStart2_5 = IIf(txtDiscreteStart2_5.Text <> "N/A", txtDiscreteStart2_5.Text, strDiscreteStart2_5)
-        strDiscreteStart3_5 = IIf(txtDiscreteStart3_5.Text <> "N/A", txtDiscreteStart3_5.Text, strDiscreteStart3_5)
-        strDiscreteStart4_5 = IIf(txtDiscreteStart4_5.Text <> "N/A", txtDiscreteStart4_5.Text, strDiscreteStart4_5)
-        strDiscreteStart5_5 = IIf(txtDiscreteStart5_5.Text <> "N/A", txtDiscreteStart5_5.Text, strDiscreteStart5_5)
-        strDiscreteStart6_5 = IIf(txtDiscreteStart6_5.Text <> "N/A", txtDiscreteStart6_5.Text, strDiscreteStart6_5)
-        strDiscreteStart7_5 = IIf(txtDiscreteStart7_5.Text <> "N/A", txtDiscreteStart7_5.Text, strDiscreteStart7_5)
-        strDiscreteStart8_5 = IIf(txtDiscreteStart8_5.Text <> "N/A", txtDiscreteStart8_5.Text, strDiscreteStart8_5)
-        strDiscreteStart9_5 = IIf(txtDiscreteStart9_5.Text <> "N/A", txtDiscreteStart9_5.Text, strDiscreteStart9_5)
-        strDiscreteStart10_5 = IIf(txtDiscreteStart10_5.Text <> "N/A", txtDiscreteStart10_5.Text, strDiscreteStart10_5)
+        ' counts as missing and gets a default. Text that CUInt cannot convert is remembered as
+        ' an empty string, so it gets a default too.
+        strDiscreteStart1_5 = CapturedAddressText(txtDiscreteStart1_5.Text, strDiscreteStart1_5)
+        strDiscreteStart2_5 = CapturedAddressText(txtDiscreteStart2_5.Text, strDiscreteStart2_5)
+        strDiscreteStart3_5 = CapturedAddressText(txtDiscreteStart3_5.Text, strDiscreteStart3_5)
+        strDiscreteStart4_5 = CapturedAddressText(txtDiscreteStart4_5.Text, strDiscreteStart4_5)
+        strDiscreteStart5_5 = CapturedAddressText(txtDiscreteStart5_5.Text, strDiscreteStart5_5)
+        strDiscreteStart6_5 = CapturedAddressText(txtDiscreteStart6_5.Text, strDiscreteStart6_5)
+        strDiscreteStart7_5 = CapturedAddressText(txtDiscreteStart7_5.Text, strDiscreteStart7_5)
+        strDiscreteStart8_5 = CapturedAddressText(txtDiscreteStart8_5.Text, strDiscreteStart8_5)
+        strDiscreteStart9_5 = CapturedAddressText(txtDiscreteStart9_5.Text, strDiscreteStart9_5)
+        strDiscreteStart10_5 = CapturedAddressText(txtDiscreteStart10_5.Text, strDiscreteStart10_5)
         ' Typing "N/A" into any box counts as no entry. The remembered value is kept and written
         ' back, or a default is used if nothing was remembered.
-        strDiscreteEnd1_5 = IIf(txtDiscreteEnd1_5.Text <> "N/A", txtDiscreteEnd1_5.Text, strDiscreteEnd1_5)
-        strDiscreteEnd2_5 = IIf(txtDiscreteEnd2_5.Text <> "N/A", txtDiscreteEnd2_5.Text, strDiscreteEnd2_5)
-        strDiscreteEnd3_5 = IIf(txtDiscreteEnd3_5.Text <> "N/A", txtDiscreteEnd3_5.Text, strDiscreteEnd3_5)
-        strDiscreteEnd4_5 = IIf(txtDiscreteEnd4_5.Text <> "N/A", txtDiscreteEnd4_5.Text, strDiscreteEnd4_5)
-        strDiscreteEnd5_5 = IIf(txtDiscreteEnd5_5.Text <> "N/A", txtDiscreteEnd5_5.Text, strDiscreteEnd5_5)
-        strDiscreteEnd6_5 = IIf(txtDiscreteEnd6_5.Text <> "N/A", txtDiscreteEnd6_5.Text, strDiscreteEnd6_5)
-        strDiscreteEnd7_5 = IIf(txtDiscreteEnd7_5.Text <> "N/A", txtDiscreteEnd7_5.Text, strDiscreteEnd7_5)
-        strDiscreteEnd8_5 = IIf(txtDiscreteEnd8_5.Text <> "N/A", txtDiscreteEnd8_5.Text, strDiscreteEnd8_5)
-        strDiscreteEnd9_5 = IIf(txtDiscreteEnd9_5.Text <> "N/A", txtDiscreteEnd9_5.Text, strDiscreteEnd9_5)
-        strDiscreteEnd10_5 = IIf(txtDiscreteEnd10_5.Text <> "N/A", txtDiscreteEnd10_5.Text, strDiscreteEnd10_5)
+        strDiscreteEnd1_5 = CapturedAddressText(txtDiscreteEnd1_5.Text, strDiscreteEnd1_5)
+        strDiscreteEnd2_5 = CapturedAddressText(txtDiscreteEnd2_5.Text, strDiscreteEnd2_5)
+        strDiscreteEnd3_5 = CapturedAddressText(txtDiscreteEnd3_5.Text, strDiscreteEnd3_5)
+        strDiscreteEnd4_5 = CapturedAddressText(txtDiscreteEnd4_5.Text, strDiscreteEnd4_5)
+        strDiscreteEnd5_5 = CapturedAddressText(txtDiscreteEnd5_5.Text, strDiscreteEnd5_5)
+        strDiscreteEnd6_5 = CapturedAddressText(txtDiscreteEnd6_5.Text, strDiscreteEnd6_5)
+        strDiscreteEnd7_5 = CapturedAddressText(txtDiscreteEnd7_5.Text, strDiscreteEnd7_5)
+        strDiscreteEnd8_5 = CapturedAddressText(txtDiscreteEnd8_5.Text, strDiscreteEnd8_5)
+        strDiscreteEnd9_5 = CapturedAddressText(txtDiscreteEnd9_5.Text, strDiscreteEnd9_5)
+        strDiscreteEnd10_5 = CapturedAddressText(txtDiscreteEnd10_5.Text, strDiscreteEnd10_5)
         ' SelectedIndex is used directly as the number of ranges, so the list items must stay in
         ' order from 0 to 10. An index outside 0 to 10, including -1 when nothing is selected,
         ' matches no case. The boxes then keep their current text and enabled state and only the
@@ -215,10 +215,7 @@ Partial Public Class diaDeviceSetting
                 ' a kept end of 10100 gives a start of 10105 and, if that end is missing too, an
                 ' end of 10110. Each start must be filled after the previous end, and each end
                 ' after its own start. Swapped, they would read the box's old text, which may
-                ' still be "N/A" and make CUInt throw. CUInt throws InvalidCastException on
-                ' non-numeric text and OverflowException on a negative number. A bad kept entry in
-                ' the box before therefore ends the handler at that point, and later boxes and the
-                ' address arrays are left as they were.
+                ' still be "N/A" and make CUInt throw.
                 If strDiscreteStart2_5 = "N/A" OrElse (Trim(strDiscreteStart2_5) = "") Then
                     txtDiscreteStart2_5.Text = CUInt(txtDiscreteEnd1_5.Text) + 5
                 Else
@@ -1011,9 +1008,7 @@ Partial Public Class diaDeviceSetting
         ' Copy the visible numbers into the address arrays, using slots 1 to 10 to match the range
         ' numbers. Boxes showing "N/A" are skipped, so the slots of ranges beyond the chosen count
         ' keep whatever number they last held, and lowering the count does not clear them. Slot 0
-        ' is never written here. CInt throws InvalidCastException on empty or non-numeric text and
-        ' OverflowException above 2,147,483,647. A kept entry is written back unchecked, so it can
-        ' fail here even when CUInt accepted it above.
+        ' is never written here.
         If txtDiscreteStart1_5.Text <> "N/A" Then SegDiscreteAddrStart_5(1) = CInt(txtDiscreteStart1_5.Text)
         If txtDiscreteStart2_5.Text <> "N/A" Then SegDiscreteAddrStart_5(2) = CInt(txtDiscreteStart2_5.Text)
         If txtDiscreteStart3_5.Text <> "N/A" Then SegDiscreteAddrStart_5(3) = CInt(txtDiscreteStart3_5.Text)
