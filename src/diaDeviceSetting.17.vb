@@ -45,31 +45,30 @@ Partial Public Class diaDeviceSetting
         ' boxes of unused ranges with "N/A" and would lose what the user typed. A box showing
         ' "N/A" leaves its remembered value alone. Any other text replaces it, including an empty
         ' string, so a box the user cleared drops its old number and gets a default again below.
-        ' IIf evaluates both of its arguments, which does no harm here because both are plain
-        ' strings.
-        bCoilStart1 = IIf(txtCoilStart1_5.Text <> "N/A", txtCoilStart1_5.Text, bCoilStart1)
-        bCoilStart2 = IIf(txtCoilStart2_5.Text <> "N/A", txtCoilStart2_5.Text, bCoilStart2)
-        bCoilStart3 = IIf(txtCoilStart3_5.Text <> "N/A", txtCoilStart3_5.Text, bCoilStart3)
-        bCoilStart4 = IIf(txtCoilStart4_5.Text <> "N/A", txtCoilStart4_5.Text, bCoilStart4)
-        bCoilStart5 = IIf(txtCoilStart5_5.Text <> "N/A", txtCoilStart5_5.Text, bCoilStart5)
-        bCoilStart6 = IIf(txtCoilStart6_5.Text <> "N/A", txtCoilStart6_5.Text, bCoilStart6)
-        bCoilStart7 = IIf(txtCoilStart7_5.Text <> "N/A", txtCoilStart7_5.Text, bCoilStart7)
-        bCoilStart8 = IIf(txtCoilStart8_5.Text <> "N/A", txtCoilStart8_5.Text, bCoilStart8)
-        bCoilStart9 = IIf(txtCoilStart9_5.Text <> "N/A", txtCoilStart9_5.Text, bCoilStart9)
-        bCoilStart10 = IIf(txtCoilStart10_5.Text <> "N/A", txtCoilStart10_5.Text, bCoilStart10)
+        ' Text that CUInt cannot convert is kept as an empty string, so it also gets a default.
+        bCoilStart1 = CapturedAddressText(txtCoilStart1_5.Text, bCoilStart1)
+        bCoilStart2 = CapturedAddressText(txtCoilStart2_5.Text, bCoilStart2)
+        bCoilStart3 = CapturedAddressText(txtCoilStart3_5.Text, bCoilStart3)
+        bCoilStart4 = CapturedAddressText(txtCoilStart4_5.Text, bCoilStart4)
+        bCoilStart5 = CapturedAddressText(txtCoilStart5_5.Text, bCoilStart5)
+        bCoilStart6 = CapturedAddressText(txtCoilStart6_5.Text, bCoilStart6)
+        bCoilStart7 = CapturedAddressText(txtCoilStart7_5.Text, bCoilStart7)
+        bCoilStart8 = CapturedAddressText(txtCoilStart8_5.Text, bCoilStart8)
+        bCoilStart9 = CapturedAddressText(txtCoilStart9_5.Text, bCoilStart9)
+        bCoilStart10 = CapturedAddressText(txtCoilStart10_5.Text, bCoilStart10)
 
         ' End boxes are remembered separately from start boxes. A kept start can therefore be
         ' paired with a freshly derived end, and a kept end with a derived start.
-        bCoilEnd1 = IIf(txtCoilEnd1_5.Text <> "N/A", txtCoilEnd1_5.Text, bCoilEnd1)
-        bCoilEnd2 = IIf(txtCoilEnd2_5.Text <> "N/A", txtCoilEnd2_5.Text, bCoilEnd2)
-        bCoilEnd3 = IIf(txtCoilEnd3_5.Text <> "N/A", txtCoilEnd3_5.Text, bCoilEnd3)
-        bCoilEnd4 = IIf(txtCoilEnd4_5.Text <> "N/A", txtCoilEnd4_5.Text, bCoilEnd4)
-        bCoilEnd5 = IIf(txtCoilEnd5_5.Text <> "N/A", txtCoilEnd5_5.Text, bCoilEnd5)
-        bCoilEnd6 = IIf(txtCoilEnd6_5.Text <> "N/A", txtCoilEnd6_5.Text, bCoilEnd6)
-        bCoilEnd7 = IIf(txtCoilEnd7_5.Text <> "N/A", txtCoilEnd7_5.Text, bCoilEnd7)
-        bCoilEnd8 = IIf(txtCoilEnd8_5.Text <> "N/A", txtCoilEnd8_5.Text, bCoilEnd8)
-        bCoilEnd9 = IIf(txtCoilEnd9_5.Text <> "N/A", txtCoilEnd9_5.Text, bCoilEnd9)
-        bCoilEnd10 = IIf(txtCoilEnd10_5.Text <> "N/A", txtCoilEnd10_5.Text, bCoilEnd10)
+        bCoilEnd1 = CapturedAddressText(txtCoilEnd1_5.Text, bCoilEnd1)
+        bCoilEnd2 = CapturedAddressText(txtCoilEnd2_5.Text, bCoilEnd2)
+        bCoilEnd3 = CapturedAddressText(txtCoilEnd3_5.Text, bCoilEnd3)
+        bCoilEnd4 = CapturedAddressText(txtCoilEnd4_5.Text, bCoilEnd4)
+        bCoilEnd5 = CapturedAddressText(txtCoilEnd5_5.Text, bCoilEnd5)
+        bCoilEnd6 = CapturedAddressText(txtCoilEnd6_5.Text, bCoilEnd6)
+        bCoilEnd7 = CapturedAddressText(txtCoilEnd7_5.Text, bCoilEnd7)
+        bCoilEnd8 = CapturedAddressText(txtCoilEnd8_5.Text, bCoilEnd8)
+        bCoilEnd9 = CapturedAddressText(txtCoilEnd9_5.Text, bCoilEnd9)
+        bCoilEnd10 = CapturedAddressText(txtCoilEnd10_5.Text, bCoilEnd10)
 
         ' Each branch sets Enabled and Text for all twenty boxes, so the result does not depend on
         ' the previous count. After any branch, a box is disabled exactly when it shows "N/A".
@@ -154,10 +153,8 @@ Partial Public Class diaDeviceSetting
                     ' A remembered value is parsed with CUInt and written back zero-padded: five
                     ' digits below 10000, six digits from 10000 up. For example 42 becomes "00042"
                     ' and 12345 becomes "012345". Format pads but never truncates, so a value with
-                    ' more than six digits is shown in full. Text that is not a non-negative whole
-                    ' number makes CUInt throw. Nothing in this handler catches that, so boxes
-                    ' already updated earlier in this call keep their new text and state, and the
-                    ' rest keep what they had.
+                    ' more than six digits is shown in full. Text that CUInt cannot convert is
+                    ' turned into an empty string by the capture step, so it never reaches here.
                     txtCoilStart1_5.Text = IIf(CUInt(bCoilStart1) >= 10000, Format(CUInt(bCoilStart1), "000000"), Format(CUInt(bCoilStart1), "00000"))
                 End If
                 ' These boxes are set to "N/A" only after the capture at the top, so their numbers
@@ -1107,8 +1104,7 @@ Partial Public Class diaDeviceSetting
         ' and this step skips it.
         If txtCoilStart1_5.Text <> "N/A" Then
             ' CInt turns the padded text back into a number, so "00010" stores 10 and "012345"
-            ' stores 12345. Values above 2147483647 make CInt throw an OverflowException at this
-            ' point.
+            ' stores 12345.
             SegCoilAddrStart_5(1) = CInt(txtCoilStart1_5.Text)
         End If
 
