@@ -686,12 +686,19 @@ Partial Public Class diaDeviceSetting
             tb.BackColor = Color.Yellow
             Return False
         End If
+        If CInt(tb.Text.Substring(1)) > &H10000 Then
+            MsgBox("Please use 1xxxx or 1xxxxx as address", , "Segment Start/End address")
+            tb.SelectAll()
+            tb.Focus()
+            tb.BackColor = Color.Yellow
+            Return False
+        End If
         If ((SegmentNo > 1) OrElse (Not IsStartAddr)) Then
             If (IsStartAddr) Then
                 SegDiscreteAddrStart_1to4(SegmentNo) = CInt(tb.Text)
-                ' A start must be strictly above the previous discrete segment's end: after an end
-                ' of 10008, a start of 10008 is refused.
-                If SegDiscreteAddrStart_1to4(SegmentNo) <= SegDiscreteAddrEnd_1to4(SegmentNo - 1) Then
+                ' A start must be strictly above the previous discrete segment's end, compared
+                ' without the prefix digit: after an end of 10008, a start of 10008 is refused.
+                If DiscreteRealAddr(SegDiscreteAddrStart_1to4(SegmentNo)) <= DiscreteRealAddr(SegDiscreteAddrEnd_1to4(SegmentNo - 1)) Then
                     MsgBox("Modbus Segmens are overlapped, please change this start address and make sure it is greater than previous line end address", , "Segment Start/End address")
 
                     tb.SelectAll()

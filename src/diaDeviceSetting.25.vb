@@ -164,10 +164,17 @@ Partial Public Class diaDeviceSetting
 
         ' This pattern needs exactly one leading 1 followed by four or five digits. "10001" and
         ' "100001" pass, while "1234" and "20001" fail. The whole text, prefix included, is what
-        ' gets stored and compared.
+        ' gets stored.
         RE = New System.Text.RegularExpressions.Regex("^[1]{1}\d{4,5}$")
         TB = sender
         If RE.IsMatch(TB.Text) = False Then
+            MsgBox("Please use 1xxxx or 1xxxxx as address", MsgBoxStyle.OkOnly, "Segment Start/End address")
+            TB.SelectAll()
+            TB.Focus()
+            TB.BackColor = Color.Yellow
+            Return False
+        End If
+        If CInt(TB.Text.Substring(1)) > &H10000 Then
             MsgBox("Please use 1xxxx or 1xxxxx as address", MsgBoxStyle.OkOnly, "Segment Start/End address")
             TB.SelectAll()
             TB.Focus()
@@ -180,9 +187,9 @@ Partial Public Class diaDeviceSetting
                 ' The value is written to the array before the comparison, so it stays there even
                 ' when the check below fails.
                 SegDiscreteAddrStart_5(SegmentNo) = CInt(TB.Text)
-                ' The comparison is numeric across the 5- and 6-digit forms. For example, a
-                ' previous end of 19999 and a start of 100000 passes, because 100000 > 19999.
-                If SegDiscreteAddrStart_5(SegmentNo) <= SegDiscreteAddrEnd_5(SegmentNo - 1) Then
+                ' The comparison uses the address without its prefix digit. For example, a
+                ' previous end of 19999 and a start of 100000 fails, because 0 <= 9999.
+                If DiscreteRealAddr(SegDiscreteAddrStart_5(SegmentNo)) <= DiscreteRealAddr(SegDiscreteAddrEnd_5(SegmentNo - 1)) Then
                     MsgBox("Modbus Segmens are overlapped, please change this start address and make sure it is greater than previous line end address", MsgBoxStyle.OkOnly, "Segment Start/End address")
                     TB.SelectAll()
                     TB.Focus()
@@ -219,6 +226,11 @@ Partial Public Class diaDeviceSetting
 
         TB.BackColor = SystemColors.Window
         Return True
+    End Function
+    Private Function DiscreteRealAddr(ByVal Addr As Integer) As Integer
+        If Addr >= 100000 Then Return Addr - 100000
+        If Addr >= 10000 Then Return Addr - 10000
+        Return Addr
     End Function
     ''' <summary>
     ''' The result is not used here, and e.Cancel is left unchanged. The yellow background and the
