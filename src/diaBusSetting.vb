@@ -351,9 +351,12 @@ Public Class diaBusSetting
         Dim fs As FileStream = New FileStream("Garneza_Cur.bcfg", FileMode.Create, FileAccess.Write)
         Dim formatter As BinaryFormatter = New BinaryFormatter
 
-        Form2Param()
-        formatter.Serialize(fs, ConfigData)
-        fs.Close()
+        Try
+            Form2Param()
+            formatter.Serialize(fs, ConfigData)
+        Finally
+            fs.Close()
+        End Try
         myParent.SaveToolStripMenuItem.Enabled = Save_old
         myParent.SaveAsToolStripMenuItem.Enabled = SaveAs_old
         myParent.SaveAllToolStripMenuItem.Enabled = SaveAll_old

@@ -24,13 +24,18 @@ Partial Public Class diaDeviceSetting
         myParent.SaveAllToolStripMenuItem.Enabled = SaveAll_old
     End Sub
     Private Sub myHideForm()
+        ' The fields are read before the file is recreated, so a field that cannot be stored
+        ' leaves the saved settings as they were.
+        Form2Param()
         Dim fs As FileStream = New FileStream("Garneza_Cur.dcfg", FileMode.Create, FileAccess.Write)
         Dim formatter As New BinaryFormatter
 
         ' Here's the Save Data File sub'
-        Form2Param()
-        formatter.Serialize(fs, myParent.ConFigDevice)
-        fs.Close()
+        Try
+            formatter.Serialize(fs, myParent.ConFigDevice)
+        Finally
+            fs.Close()
+        End Try
 
         'Restore software orignal status'
         myParent.SaveToolStripMenuItem.Enabled = Save_old
@@ -67,8 +72,9 @@ Partial Public Class diaDeviceSetting
             grpcommand1.Hide()
         End If
 
+        Dim fileReader As FileStream = Nothing
         Try
-            Dim fileReader As New FileStream("Garneza_Cur.dcfg", FileMode.Open, FileAccess.Read)
+            fileReader = New FileStream("Garneza_Cur.dcfg", FileMode.Open, FileAccess.Read)
             Dim formatter As New BinaryFormatter
             Dim filesave As frmPCUtility = myParent
 
@@ -94,6 +100,7 @@ Partial Public Class diaDeviceSetting
             fileReader.Close()
 
         Catch Ex As Exception
+            If fileReader IsNot Nothing Then fileReader.Close()
             '' for test and debug'
             myParent.ConFigDevice.DeviceComPort = "COM1"
             myParent.ConFigDevice.InputRegSegmQty_1to4 = 1
@@ -194,7 +201,7 @@ Partial Public Class diaDeviceSetting
             SerialPort1.PortName = "COM" & y
             If SerialPort1.PortName.Equals(myParent.DeviceComPort) AndAlso myParent.DeviceComPort_Is_open = True Then
                 cmbComPort.Items.Add(SerialPort1.PortName)
-                z = y - 1
+                z = cmbComPort.Items.Count - 1
             Else
                 Try
                     SerialPort1.Open()
