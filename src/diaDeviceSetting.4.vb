@@ -40,7 +40,7 @@ Partial Public Class diaDeviceSetting
                 If Trim(txtModbusID2.Text) = "" Then txtModbusID2.Text = "2"
 
                 ' If both IDs are "7", ID2 becomes "8".
-                If CInt(txtModbusID1.Text) = CInt(txtModbusID2.Text) Then
+                If IsNumeric(txtModbusID1.Text) AndAlso IsNumeric(txtModbusID2.Text) AndAlso CInt(txtModbusID1.Text) = CInt(txtModbusID2.Text) Then
                     txtModbusID2.Text = CInt(txtModbusID1.Text) + 1
                 End If
 
