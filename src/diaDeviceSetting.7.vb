@@ -43,33 +43,32 @@ Partial Public Class diaDeviceSetting
         ' hidden fields with "N/A". Capturing afterwards would lose the values of segments the
         ' user has just switched off. A field showing "N/A" leaves its cached value alone. A field
         ' the user emptied stores an empty string, which the cases treat like "N/A" and replace
-        ' with a default.
-        SegStartForImport1 = IIf(txtHoldingStart1_1to4.Text <> "N/A", txtHoldingStart1_1to4.Text, SegStartForImport1)
-        SegStartForImport2 = IIf(txtHoldingStart2_1to4.Text <> "N/A", txtHoldingStart2_1to4.Text, SegStartForImport2)
-        SegStartForImport3 = IIf(txtHoldingStart3_1to4.Text <> "N/A", txtHoldingStart3_1to4.Text, SegStartForImport3)
-        SegStartForImport4 = IIf(txtHoldingStart4_1to4.Text <> "N/A", txtHoldingStart4_1to4.Text, SegStartForImport4)
-        SegStartForImport5 = IIf(txtHoldingStart5_1to4.Text <> "N/A", txtHoldingStart5_1to4.Text, SegStartForImport5)
-        SegStartForImport6 = IIf(txtHoldingStart6_1to4.Text <> "N/A", txtHoldingStart6_1to4.Text, SegStartForImport6)
-        SegStartForImport7 = IIf(txtHoldingStart7_1to4.Text <> "N/A", txtHoldingStart7_1to4.Text, SegStartForImport7)
-        SegStartForImport8 = IIf(txtHoldingStart8_1to4.Text <> "N/A", txtHoldingStart8_1to4.Text, SegStartForImport8)
-        SegStartForImport9 = IIf(txtHoldingStart9_1to4.Text <> "N/A", txtHoldingStart9_1to4.Text, SegStartForImport9)
-        SegStartForImport10 = IIf(txtHoldingStart10_1to4.Text <> "N/A", txtHoldingStart10_1to4.Text, SegStartForImport10)
+        ' with a default. Text that CUInt cannot convert stores an empty string too.
+        SegStartForImport1 = CapturedAddressText(txtHoldingStart1_1to4.Text, SegStartForImport1)
+        SegStartForImport2 = CapturedAddressText(txtHoldingStart2_1to4.Text, SegStartForImport2)
+        SegStartForImport3 = CapturedAddressText(txtHoldingStart3_1to4.Text, SegStartForImport3)
+        SegStartForImport4 = CapturedAddressText(txtHoldingStart4_1to4.Text, SegStartForImport4)
+        SegStartForImport5 = CapturedAddressText(txtHoldingStart5_1to4.Text, SegStartForImport5)
+        SegStartForImport6 = CapturedAddressText(txtHoldingStart6_1to4.Text, SegStartForImport6)
+        SegStartForImport7 = CapturedAddressText(txtHoldingStart7_1to4.Text, SegStartForImport7)
+        SegStartForImport8 = CapturedAddressText(txtHoldingStart8_1to4.Text, SegStartForImport8)
+        SegStartForImport9 = CapturedAddressText(txtHoldingStart9_1to4.Text, SegStartForImport9)
+        SegStartForImport10 = CapturedAddressText(txtHoldingStart10_1to4.Text, SegStartForImport10)
 
 
 
         ' End fields follow the same rule: only text other than "N/A" replaces the cached value,
-        ' so an end address survives while its segment is hidden. IIf evaluates both branches, but
-        ' both are plain text reads, and its Object result becomes a String on assignment.
-        SegEndForImport1 = IIf(txtHoldingEnd1_1to4.Text <> "N/A", txtHoldingEnd1_1to4.Text, SegEndForImport1)
-        SegEndForImport2 = IIf(txtHoldingEnd2_1to4.Text <> "N/A", txtHoldingEnd2_1to4.Text, SegEndForImport2)
-        SegEndForImport3 = IIf(txtHoldingEnd3_1to4.Text <> "N/A", txtHoldingEnd3_1to4.Text, SegEndForImport3)
-        SegEndForImport4 = IIf(txtHoldingEnd4_1to4.Text <> "N/A", txtHoldingEnd4_1to4.Text, SegEndForImport4)
-        SegEndForImport5 = IIf(txtHoldingEnd5_1to4.Text <> "N/A", txtHoldingEnd5_1to4.Text, SegEndForImport5)
-        SegEndForImport6 = IIf(txtHoldingEnd6_1to4.Text <> "N/A", txtHoldingEnd6_1to4.Text, SegEndForImport6)
-        SegEndForImport7 = IIf(txtHoldingEnd7_1to4.Text <> "N/A", txtHoldingEnd7_1to4.Text, SegEndForImport7)
-        SegEndForImport8 = IIf(txtHoldingEnd8_1to4.Text <> "N/A", txtHoldingEnd8_1to4.Text, SegEndForImport8)
-        SegEndForImport9 = IIf(txtHoldingEnd9_1to4.Text <> "N/A", txtHoldingEnd9_1to4.Text, SegEndForImport9)
-        SegEndForImport10 = IIf(txtHoldingEnd10_1to4.Text <> "N/A", txtHoldingEnd10_1to4.Text, SegEndForImport10)
+        ' so an end address survives while its segment is hidden.
+        SegEndForImport1 = CapturedAddressText(txtHoldingEnd1_1to4.Text, SegEndForImport1)
+        SegEndForImport2 = CapturedAddressText(txtHoldingEnd2_1to4.Text, SegEndForImport2)
+        SegEndForImport3 = CapturedAddressText(txtHoldingEnd3_1to4.Text, SegEndForImport3)
+        SegEndForImport4 = CapturedAddressText(txtHoldingEnd4_1to4.Text, SegEndForImport4)
+        SegEndForImport5 = CapturedAddressText(txtHoldingEnd5_1to4.Text, SegEndForImport5)
+        SegEndForImport6 = CapturedAddressText(txtHoldingEnd6_1to4.Text, SegEndForImport6)
+        SegEndForImport7 = CapturedAddressText(txtHoldingEnd7_1to4.Text, SegEndForImport7)
+        SegEndForImport8 = CapturedAddressText(txtHoldingEnd8_1to4.Text, SegEndForImport8)
+        SegEndForImport9 = CapturedAddressText(txtHoldingEnd9_1to4.Text, SegEndForImport9)
+        SegEndForImport10 = CapturedAddressText(txtHoldingEnd10_1to4.Text, SegEndForImport10)
         ' SelectedIndex is used directly as the number of active segments, so the list must hold
         ' the counts 0 to 10 in that order. With no selection (-1) no case matches. The fields
         ' then keep their text and enabled state, but the capture above and the array writes below
