@@ -43,33 +43,34 @@ Partial Public Class diaDeviceSetting
         Static v_strDiscreteEnd10_1to4 As String = "N/A"
 
         ' save current value
-        v_strDiscreteStart1_1to4 = IIf(txtDiscreteStart1_1to4.Text <> "N/A", txtDiscreteStart1_1to4.Text, v_strDiscreteStart1_1to4)
+        v_strDiscreteStart1_1to4 = CapturedAddressText(txtDiscreteStart1_1to4.Text, v_strDiscreteStart1_1to4)
         ' This capture runs before the Select Case because the branches below overwrite every
         ' unused box with "N/A". Capturing first is what lets a hidden segment keep its numbers. A
         ' box showing "N/A" never replaces its remembered value, but any other text does,
         ' including an empty string. An empty or blank remembered value is later treated like
-        ' "N/A" and replaced by a default. Example: choose 5 segments, type new numbers into
+        ' "N/A" and replaced by a default, and so is text that CUInt cannot convert, which is
+        ' remembered as empty. Example: choose 5 segments, type new numbers into
         ' segment 4, drop to 2, then go back to 5. Segment 4 reappears with the typed numbers,
         ' because they were captured when the count dropped to 2.
-        v_strDiscreteStart2_1to4 = IIf(txtDiscreteStart2_1to4.Text <> "N/A", txtDiscreteStart2_1to4.Text, v_strDiscreteStart2_1to4)
-        v_strDiscreteStart3_1to4 = IIf(txtDiscreteStart3_1to4.Text <> "N/A", txtDiscreteStart3_1to4.Text, v_strDiscreteStart3_1to4)
-        v_strDiscreteStart4_1to4 = IIf(txtDiscreteStart4_1to4.Text <> "N/A", txtDiscreteStart4_1to4.Text, v_strDiscreteStart4_1to4)
-        v_strDiscreteStart5_1to4 = IIf(txtDiscreteStart5_1to4.Text <> "N/A", txtDiscreteStart5_1to4.Text, v_strDiscreteStart5_1to4)
-        v_strDiscreteStart6_1to4 = IIf(txtDiscreteStart6_1to4.Text <> "N/A", txtDiscreteStart6_1to4.Text, v_strDiscreteStart6_1to4)
-        v_strDiscreteStart7_1to4 = IIf(txtDiscreteStart7_1to4.Text <> "N/A", txtDiscreteStart7_1to4.Text, v_strDiscreteStart7_1to4)
-        v_strDiscreteStart8_1to4 = IIf(txtDiscreteStart8_1to4.Text <> "N/A", txtDiscreteStart8_1to4.Text, v_strDiscreteStart8_1to4)
-        v_strDiscreteStart9_1to4 = IIf(txtDiscreteStart9_1to4.Text <> "N/A", txtDiscreteStart9_1to4.Text, v_strDiscreteStart9_1to4)
-        v_strDiscreteStart10_1to4 = IIf(txtDiscreteStart10_1to4.Text <> "N/A", txtDiscreteStart10_1to4.Text, v_strDiscreteStart10_1to4)
-        v_strDiscreteEnd1_1to4 = IIf(txtDiscreteEnd1_1to4.Text <> "N/A", txtDiscreteEnd1_1to4.Text, v_strDiscreteEnd1_1to4)
-        v_strDiscreteEnd2_1to4 = IIf(txtDiscreteEnd2_1to4.Text <> "N/A", txtDiscreteEnd2_1to4.Text, v_strDiscreteEnd2_1to4)
-        v_strDiscreteEnd3_1to4 = IIf(txtDiscreteEnd3_1to4.Text <> "N/A", txtDiscreteEnd3_1to4.Text, v_strDiscreteEnd3_1to4)
-        v_strDiscreteEnd4_1to4 = IIf(txtDiscreteEnd4_1to4.Text <> "N/A", txtDiscreteEnd4_1to4.Text, v_strDiscreteEnd4_1to4)
-        v_strDiscreteEnd5_1to4 = IIf(txtDiscreteEnd5_1to4.Text <> "N/A", txtDiscreteEnd5_1to4.Text, v_strDiscreteEnd5_1to4)
-        v_strDiscreteEnd6_1to4 = IIf(txtDiscreteEnd6_1to4.Text <> "N/A", txtDiscreteEnd6_1to4.Text, v_strDiscreteEnd6_1to4)
-        v_strDiscreteEnd7_1to4 = IIf(txtDiscreteEnd7_1to4.Text <> "N/A", txtDiscreteEnd7_1to4.Text, v_strDiscreteEnd7_1to4)
-        v_strDiscreteEnd8_1to4 = IIf(txtDiscreteEnd8_1to4.Text <> "N/A", txtDiscreteEnd8_1to4.Text, v_strDiscreteEnd8_1to4)
-        v_strDiscreteEnd9_1to4 = IIf(txtDiscreteEnd9_1to4.Text <> "N/A", txtDiscreteEnd9_1to4.Text, v_strDiscreteEnd9_1to4)
-        v_strDiscreteEnd10_1to4 = IIf(txtDiscreteEnd10_1to4.Text <> "N/A", txtDiscreteEnd10_1to4.Text, v_strDiscreteEnd10_1to4)
+        v_strDiscreteStart2_1to4 = CapturedAddressText(txtDiscreteStart2_1to4.Text, v_strDiscreteStart2_1to4)
+        v_strDiscreteStart3_1to4 = CapturedAddressText(txtDiscreteStart3_1to4.Text, v_strDiscreteStart3_1to4)
+        v_strDiscreteStart4_1to4 = CapturedAddressText(txtDiscreteStart4_1to4.Text, v_strDiscreteStart4_1to4)
+        v_strDiscreteStart5_1to4 = CapturedAddressText(txtDiscreteStart5_1to4.Text, v_strDiscreteStart5_1to4)
+        v_strDiscreteStart6_1to4 = CapturedAddressText(txtDiscreteStart6_1to4.Text, v_strDiscreteStart6_1to4)
+        v_strDiscreteStart7_1to4 = CapturedAddressText(txtDiscreteStart7_1to4.Text, v_strDiscreteStart7_1to4)
+        v_strDiscreteStart8_1to4 = CapturedAddressText(txtDiscreteStart8_1to4.Text, v_strDiscreteStart8_1to4)
+        v_strDiscreteStart9_1to4 = CapturedAddressText(txtDiscreteStart9_1to4.Text, v_strDiscreteStart9_1to4)
+        v_strDiscreteStart10_1to4 = CapturedAddressText(txtDiscreteStart10_1to4.Text, v_strDiscreteStart10_1to4)
+        v_strDiscreteEnd1_1to4 = CapturedAddressText(txtDiscreteEnd1_1to4.Text, v_strDiscreteEnd1_1to4)
+        v_strDiscreteEnd2_1to4 = CapturedAddressText(txtDiscreteEnd2_1to4.Text, v_strDiscreteEnd2_1to4)
+        v_strDiscreteEnd3_1to4 = CapturedAddressText(txtDiscreteEnd3_1to4.Text, v_strDiscreteEnd3_1to4)
+        v_strDiscreteEnd4_1to4 = CapturedAddressText(txtDiscreteEnd4_1to4.Text, v_strDiscreteEnd4_1to4)
+        v_strDiscreteEnd5_1to4 = CapturedAddressText(txtDiscreteEnd5_1to4.Text, v_strDiscreteEnd5_1to4)
+        v_strDiscreteEnd6_1to4 = CapturedAddressText(txtDiscreteEnd6_1to4.Text, v_strDiscreteEnd6_1to4)
+        v_strDiscreteEnd7_1to4 = CapturedAddressText(txtDiscreteEnd7_1to4.Text, v_strDiscreteEnd7_1to4)
+        v_strDiscreteEnd8_1to4 = CapturedAddressText(txtDiscreteEnd8_1to4.Text, v_strDiscreteEnd8_1to4)
+        v_strDiscreteEnd9_1to4 = CapturedAddressText(txtDiscreteEnd9_1to4.Text, v_strDiscreteEnd9_1to4)
+        v_strDiscreteEnd10_1to4 = CapturedAddressText(txtDiscreteEnd10_1to4.Text, v_strDiscreteEnd10_1to4)
 
         ' Index n enables segments 1 through n and marks segments n+1 through 10 with "N/A". Index
         ' 0 means none are used. Any index outside 0 to 10, including -1 when nothing is selected,
