@@ -41,35 +41,36 @@ Partial Public Class diaDeviceSetting
         Static PrevInputEnd10_5 As String = "N/A"
 
         'Get last inputstart values
-        PrevInputStart1_5 = IIf(txtInputStart1_5.Text <> "N/A", txtInputStart1_5.Text, PrevInputStart1_5)
+        PrevInputStart1_5 = CapturedAddressText(txtInputStart1_5.Text, PrevInputStart1_5)
         ' A box showing "N/A" leaves its remembered value alone. That is what lets a range hidden
         ' by a lower count reappear with its old address when the count goes up again. An empty
-        ' box is remembered as an empty string, which the cases below treat the same as "N/A".
+        ' box is remembered as an empty string, which the cases below treat the same as "N/A", and
+        ' so is text that CUInt cannot convert.
         ' Values are taken from the boxes only when this event fires, so edits count only once the
         ' selection changes.
-        PrevInputStart2_5 = IIf(txtInputStart2_5.Text <> "N/A", txtInputStart2_5.Text, PrevInputStart2_5)
-        PrevInputStart3_5 = IIf(txtInputStart3_5.Text <> "N/A", txtInputStart3_5.Text, PrevInputStart3_5)
-        PrevInputStart4_5 = IIf(txtInputStart4_5.Text <> "N/A", txtInputStart4_5.Text, PrevInputStart4_5)
-        PrevInputStart5_5 = IIf(txtInputStart5_5.Text <> "N/A", txtInputStart5_5.Text, PrevInputStart5_5)
-        PrevInputStart6_5 = IIf(txtInputStart6_5.Text <> "N/A", txtInputStart6_5.Text, PrevInputStart6_5)
-        PrevInputStart7_5 = IIf(txtInputStart7_5.Text <> "N/A", txtInputStart7_5.Text, PrevInputStart7_5)
-        PrevInputStart8_5 = IIf(txtInputStart8_5.Text <> "N/A", txtInputStart8_5.Text, PrevInputStart8_5)
-        PrevInputStart9_5 = IIf(txtInputStart9_5.Text <> "N/A", txtInputStart9_5.Text, PrevInputStart9_5)
-        PrevInputStart10_5 = IIf(txtInputStart10_5.Text <> "N/A", txtInputStart10_5.Text, PrevInputStart10_5)
+        PrevInputStart2_5 = CapturedAddressText(txtInputStart2_5.Text, PrevInputStart2_5)
+        PrevInputStart3_5 = CapturedAddressText(txtInputStart3_5.Text, PrevInputStart3_5)
+        PrevInputStart4_5 = CapturedAddressText(txtInputStart4_5.Text, PrevInputStart4_5)
+        PrevInputStart5_5 = CapturedAddressText(txtInputStart5_5.Text, PrevInputStart5_5)
+        PrevInputStart6_5 = CapturedAddressText(txtInputStart6_5.Text, PrevInputStart6_5)
+        PrevInputStart7_5 = CapturedAddressText(txtInputStart7_5.Text, PrevInputStart7_5)
+        PrevInputStart8_5 = CapturedAddressText(txtInputStart8_5.Text, PrevInputStart8_5)
+        PrevInputStart9_5 = CapturedAddressText(txtInputStart9_5.Text, PrevInputStart9_5)
+        PrevInputStart10_5 = CapturedAddressText(txtInputStart10_5.Text, PrevInputStart10_5)
 
         'Get last inputend values
-        PrevInputEnd1_5 = IIf(txtInputEnd1_5.Text <> "N/A", txtInputEnd1_5.Text, PrevInputEnd1_5)
+        PrevInputEnd1_5 = CapturedAddressText(txtInputEnd1_5.Text, PrevInputEnd1_5)
         ' Same rule as for the start values: only text other than "N/A" replaces the remembered
         ' end.
-        PrevInputEnd2_5 = IIf(txtInputEnd2_5.Text <> "N/A", txtInputEnd2_5.Text, PrevInputEnd2_5)
-        PrevInputEnd3_5 = IIf(txtInputEnd3_5.Text <> "N/A", txtInputEnd3_5.Text, PrevInputEnd3_5)
-        PrevInputEnd4_5 = IIf(txtInputEnd4_5.Text <> "N/A", txtInputEnd4_5.Text, PrevInputEnd4_5)
-        PrevInputEnd5_5 = IIf(txtInputEnd5_5.Text <> "N/A", txtInputEnd5_5.Text, PrevInputEnd5_5)
-        PrevInputEnd6_5 = IIf(txtInputEnd6_5.Text <> "N/A", txtInputEnd6_5.Text, PrevInputEnd6_5)
-        PrevInputEnd7_5 = IIf(txtInputEnd7_5.Text <> "N/A", txtInputEnd7_5.Text, PrevInputEnd7_5)
-        PrevInputEnd8_5 = IIf(txtInputEnd8_5.Text <> "N/A", txtInputEnd8_5.Text, PrevInputEnd8_5)
-        PrevInputEnd9_5 = IIf(txtInputEnd9_5.Text <> "N/A", txtInputEnd9_5.Text, PrevInputEnd9_5)
-        PrevInputEnd10_5 = IIf(txtInputEnd10_5.Text <> "N/A", txtInputEnd10_5.Text, PrevInputEnd10_5)
+        PrevInputEnd2_5 = CapturedAddressText(txtInputEnd2_5.Text, PrevInputEnd2_5)
+        PrevInputEnd3_5 = CapturedAddressText(txtInputEnd3_5.Text, PrevInputEnd3_5)
+        PrevInputEnd4_5 = CapturedAddressText(txtInputEnd4_5.Text, PrevInputEnd4_5)
+        PrevInputEnd5_5 = CapturedAddressText(txtInputEnd5_5.Text, PrevInputEnd5_5)
+        PrevInputEnd6_5 = CapturedAddressText(txtInputEnd6_5.Text, PrevInputEnd6_5)
+        PrevInputEnd7_5 = CapturedAddressText(txtInputEnd7_5.Text, PrevInputEnd7_5)
+        PrevInputEnd8_5 = CapturedAddressText(txtInputEnd8_5.Text, PrevInputEnd8_5)
+        PrevInputEnd9_5 = CapturedAddressText(txtInputEnd9_5.Text, PrevInputEnd9_5)
+        PrevInputEnd10_5 = CapturedAddressText(txtInputEnd10_5.Text, PrevInputEnd10_5)
 
 
         ' The capture above must run before this Select, because every case overwrites some boxes
@@ -232,9 +233,8 @@ Partial Public Class diaDeviceSetting
                 ' 2 = 30010. A remembered end 1 of 30100 gives 30105 instead, and every later
                 ' default shifts with it.
                 If PrevInputStart2_5 = "N/A" OrElse Trim(PrevInputStart2_5) = "" Then
-                    ' CUInt needs the text of end 1 to be a non-negative whole number. Text that
-                    ' cannot convert, such as a remembered non-numeric entry, makes CUInt throw,
-                    ' and the handler stops before the write-back. Assigning the numeric sum
+                    ' CUInt needs the text of end 1 to be a non-negative whole number, which the
+                    ' capture step makes sure of by remembering other text as empty. Assigning the numeric sum
                     ' straight to Text relies on implicit conversion, which compiles only with
                     ' Option Strict Off.
                     txtInputStart2_5.Text = CUInt(txtInputEnd1_5.Text) + 5
@@ -1178,10 +1178,7 @@ Partial Public Class diaDeviceSetting
         If Not txtInputStart9_5.Text = "N/A" Then Me.SegReadAddrStart_5(9) = CType(txtInputStart9_5.Text, Integer)
         If Not txtInputStart10_5.Text = "N/A" Then Me.SegReadAddrStart_5(10) = CType(txtInputStart10_5.Text, Integer)
 
-        ' End addresses are stored by the same rule into SegReadAddrEnd_5. CType to Integer throws
-        ' InvalidCastException for text that is not a number. A non-numeric value kept in an
-        ' enabled box therefore stops the handler partway, leaving the earlier slots written and
-        ' the later ones unchanged.
+        ' End addresses are stored by the same rule into SegReadAddrEnd_5.
         If Not txtInputEnd1_5.Text = "N/A" Then Me.SegReadAddrEnd_5(1) = CType(txtInputEnd1_5.Text, Integer)
         If Not txtInputEnd2_5.Text = "N/A" Then Me.SegReadAddrEnd_5(2) = CType(txtInputEnd2_5.Text, Integer)
         If Not txtInputEnd3_5.Text = "N/A" Then Me.SegReadAddrEnd_5(3) = CType(txtInputEnd3_5.Text, Integer)

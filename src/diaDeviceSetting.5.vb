@@ -45,29 +45,29 @@ Partial Public Class diaDeviceSetting
         ' value as it was, so lowering the count and raising it again brings back what the user
         ' had typed in the segments that were hidden. A field left empty or holding only spaces is
         ' recorded as it is, and the Trim checks below then treat it as unset and generate a
-        ' default for it.
-        lastStart1 = IIf(txtInputStart1_1to4.Text <> "N/A", txtInputStart1_1to4.Text, lastStart1)
-        lastStart2 = IIf(txtInputStart2_1to4.Text <> "N/A", txtInputStart2_1to4.Text, lastStart2)
-        lastStart3 = IIf(txtInputStart3_1to4.Text <> "N/A", txtInputStart3_1to4.Text, lastStart3)
-        lastStart4 = IIf(txtInputStart4_1to4.Text <> "N/A", txtInputStart4_1to4.Text, lastStart4)
-        lastStart5 = IIf(txtInputStart5_1to4.Text <> "N/A", txtInputStart5_1to4.Text, lastStart5)
-        lastStart6 = IIf(txtInputStart6_1to4.Text <> "N/A", txtInputStart6_1to4.Text, lastStart6)
-        lastStart7 = IIf(txtInputStart7_1to4.Text <> "N/A", txtInputStart7_1to4.Text, lastStart7)
-        lastStart8 = IIf(txtInputStart8_1to4.Text <> "N/A", txtInputStart8_1to4.Text, lastStart8)
-        lastStart9 = IIf(txtInputStart9_1to4.Text <> "N/A", txtInputStart9_1to4.Text, lastStart9)
-        lastStart10 = IIf(txtInputStart10_1to4.Text <> "N/A", txtInputStart10_1to4.Text, lastStart10)
+        ' default for it. Text that CUInt cannot convert is recorded as an empty string.
+        lastStart1 = CapturedAddressText(txtInputStart1_1to4.Text, lastStart1)
+        lastStart2 = CapturedAddressText(txtInputStart2_1to4.Text, lastStart2)
+        lastStart3 = CapturedAddressText(txtInputStart3_1to4.Text, lastStart3)
+        lastStart4 = CapturedAddressText(txtInputStart4_1to4.Text, lastStart4)
+        lastStart5 = CapturedAddressText(txtInputStart5_1to4.Text, lastStart5)
+        lastStart6 = CapturedAddressText(txtInputStart6_1to4.Text, lastStart6)
+        lastStart7 = CapturedAddressText(txtInputStart7_1to4.Text, lastStart7)
+        lastStart8 = CapturedAddressText(txtInputStart8_1to4.Text, lastStart8)
+        lastStart9 = CapturedAddressText(txtInputStart9_1to4.Text, lastStart9)
+        lastStart10 = CapturedAddressText(txtInputStart10_1to4.Text, lastStart10)
         ' End fields follow the same rule as the start fields: only text other than "N/A" replaces
         ' the remembered end.
-        lastEnd1 = IIf(txtInputEnd1_1to4.Text <> "N/A", txtInputEnd1_1to4.Text, lastEnd1)
-        lastEnd2 = IIf(txtInputEnd2_1to4.Text <> "N/A", txtInputEnd2_1to4.Text, lastEnd2)
-        lastEnd3 = IIf(txtInputEnd3_1to4.Text <> "N/A", txtInputEnd3_1to4.Text, lastEnd3)
-        lastEnd4 = IIf(txtInputEnd4_1to4.Text <> "N/A", txtInputEnd4_1to4.Text, lastEnd4)
-        lastEnd5 = IIf(txtInputEnd5_1to4.Text <> "N/A", txtInputEnd5_1to4.Text, lastEnd5)
-        lastEnd6 = IIf(txtInputEnd6_1to4.Text <> "N/A", txtInputEnd6_1to4.Text, lastEnd6)
-        lastEnd7 = IIf(txtInputEnd7_1to4.Text <> "N/A", txtInputEnd7_1to4.Text, lastEnd7)
-        lastEnd8 = IIf(txtInputEnd8_1to4.Text <> "N/A", txtInputEnd8_1to4.Text, lastEnd8)
-        lastEnd9 = IIf(txtInputEnd9_1to4.Text <> "N/A", txtInputEnd9_1to4.Text, lastEnd9)
-        lastEnd10 = IIf(txtInputEnd10_1to4.Text <> "N/A", txtInputEnd10_1to4.Text, lastEnd10)
+        lastEnd1 = CapturedAddressText(txtInputEnd1_1to4.Text, lastEnd1)
+        lastEnd2 = CapturedAddressText(txtInputEnd2_1to4.Text, lastEnd2)
+        lastEnd3 = CapturedAddressText(txtInputEnd3_1to4.Text, lastEnd3)
+        lastEnd4 = CapturedAddressText(txtInputEnd4_1to4.Text, lastEnd4)
+        lastEnd5 = CapturedAddressText(txtInputEnd5_1to4.Text, lastEnd5)
+        lastEnd6 = CapturedAddressText(txtInputEnd6_1to4.Text, lastEnd6)
+        lastEnd7 = CapturedAddressText(txtInputEnd7_1to4.Text, lastEnd7)
+        lastEnd8 = CapturedAddressText(txtInputEnd8_1to4.Text, lastEnd8)
+        lastEnd9 = CapturedAddressText(txtInputEnd9_1to4.Text, lastEnd9)
+        lastEnd10 = CapturedAddressText(txtInputEnd10_1to4.Text, lastEnd10)
 
         ' The selected index is the number of segments in use. Index n enables start and end
         ' fields 1 through n and sets fields n+1 through 10 to "N/A". An index of -1 (no

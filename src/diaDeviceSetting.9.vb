@@ -40,30 +40,30 @@ Partial Public Class diaDeviceSetting
         ' the boxes it hides with "N/A". A box showing a number, or left blank, is copied into its
         ' static. A box showing "N/A" leaves its static as it was. Moved after the Select, this
         ' block would lose every address typed into a segment that the new count hides.
-        coilstart1 = IIf(txtCoilStart1_1to4.Text <> "N/A", txtCoilStart1_1to4.Text, coilstart1)
-        coilstart2 = IIf(txtCoilStart2_1to4.Text <> "N/A", txtCoilStart2_1to4.Text, coilstart2)
-        coilstart3 = IIf(txtCoilStart3_1to4.Text <> "N/A", txtCoilStart3_1to4.Text, coilstart3)
-        coilstart4 = IIf(txtCoilStart4_1to4.Text <> "N/A", txtCoilStart4_1to4.Text, coilstart4)
-        coilstart5 = IIf(txtCoilStart5_1to4.Text <> "N/A", txtCoilStart5_1to4.Text, coilstart5)
-        coilstart6 = IIf(txtCoilStart6_1to4.Text <> "N/A", txtCoilStart6_1to4.Text, coilstart6)
-        coilstart7 = IIf(txtCoilStart7_1to4.Text <> "N/A", txtCoilStart7_1to4.Text, coilstart7)
-        coilstart8 = IIf(txtCoilStart8_1to4.Text <> "N/A", txtCoilStart8_1to4.Text, coilstart8)
-        coilstart9 = IIf(txtCoilStart9_1to4.Text <> "N/A", txtCoilStart9_1to4.Text, coilstart9)
-        coilstart10 = IIf(txtCoilStart10_1to4.Text <> "N/A", txtCoilStart10_1to4.Text, coilstart10)
+        coilstart1 = CapturedAddressText(txtCoilStart1_1to4.Text, coilstart1)
+        coilstart2 = CapturedAddressText(txtCoilStart2_1to4.Text, coilstart2)
+        coilstart3 = CapturedAddressText(txtCoilStart3_1to4.Text, coilstart3)
+        coilstart4 = CapturedAddressText(txtCoilStart4_1to4.Text, coilstart4)
+        coilstart5 = CapturedAddressText(txtCoilStart5_1to4.Text, coilstart5)
+        coilstart6 = CapturedAddressText(txtCoilStart6_1to4.Text, coilstart6)
+        coilstart7 = CapturedAddressText(txtCoilStart7_1to4.Text, coilstart7)
+        coilstart8 = CapturedAddressText(txtCoilStart8_1to4.Text, coilstart8)
+        coilstart9 = CapturedAddressText(txtCoilStart9_1to4.Text, coilstart9)
+        coilstart10 = CapturedAddressText(txtCoilStart10_1to4.Text, coilstart10)
 
         ' End boxes are captured by the same rule as starts. Start and end are remembered
         ' separately, so one can come back from memory while the other is derived. Example: a
         ' blank end with a remembered start of 300 gets a default end of 305.
-        coilend1 = IIf(txtCoilEnd1_1to4.Text <> "N/A", txtCoilEnd1_1to4.Text, coilend1)
-        coilend2 = IIf(txtCoilEnd2_1to4.Text <> "N/A", txtCoilEnd2_1to4.Text, coilend2)
-        coilend3 = IIf(txtCoilEnd3_1to4.Text <> "N/A", txtCoilEnd3_1to4.Text, coilend3)
-        coilend4 = IIf(txtCoilEnd4_1to4.Text <> "N/A", txtCoilEnd4_1to4.Text, coilend4)
-        coilend5 = IIf(txtCoilEnd5_1to4.Text <> "N/A", txtCoilEnd5_1to4.Text, coilend5)
-        coilend6 = IIf(txtCoilEnd6_1to4.Text <> "N/A", txtCoilEnd6_1to4.Text, coilend6)
-        coilend7 = IIf(txtCoilEnd7_1to4.Text <> "N/A", txtCoilEnd7_1to4.Text, coilend7)
-        coilend8 = IIf(txtCoilEnd8_1to4.Text <> "N/A", txtCoilEnd8_1to4.Text, coilend8)
-        coilend9 = IIf(txtCoilEnd9_1to4.Text <> "N/A", txtCoilEnd9_1to4.Text, coilend9)
-        coilend10 = IIf(txtCoilEnd10_1to4.Text <> "N/A", txtCoilEnd10_1to4.Text, coilend10)
+        coilend1 = CapturedAddressText(txtCoilEnd1_1to4.Text, coilend1)
+        coilend2 = CapturedAddressText(txtCoilEnd2_1to4.Text, coilend2)
+        coilend3 = CapturedAddressText(txtCoilEnd3_1to4.Text, coilend3)
+        coilend4 = CapturedAddressText(txtCoilEnd4_1to4.Text, coilend4)
+        coilend5 = CapturedAddressText(txtCoilEnd5_1to4.Text, coilend5)
+        coilend6 = CapturedAddressText(txtCoilEnd6_1to4.Text, coilend6)
+        coilend7 = CapturedAddressText(txtCoilEnd7_1to4.Text, coilend7)
+        coilend8 = CapturedAddressText(txtCoilEnd8_1to4.Text, coilend8)
+        coilend9 = CapturedAddressText(txtCoilEnd9_1to4.Text, coilend9)
+        coilend10 = CapturedAddressText(txtCoilEnd10_1to4.Text, coilend10)
 
         ' The selected index is the number of segments in use. 0 means none, and 1 to 10 enable
         ' that many start/end pairs counting from segment 1. With no selection (-1) no branch runs
@@ -159,8 +159,8 @@ Partial Public Class diaDeviceSetting
                     ' A remembered value is reformatted rather than copied. Below 10000 it is
                     ' padded to five digits, and from 10000 up to six, so 42 shows as "00042" and
                     ' 10003 as "010003". IIf evaluates both branches, so CUInt runs whichever
-                    ' width is picked. Remembered text that is non-numeric or negative makes CUInt
-                    ' raise an exception out of this handler.
+                    ' width is picked. Text that CUInt cannot convert is captured as blank, so it
+                    ' receives the default instead.
                     txtCoilStart1_1to4.Text = IIf(CUInt(coilstart1) >= 10000, Format(CUInt(coilstart1), "000000"), Format(CUInt(coilstart1), "00000"))
                 End If
                 ' Only segment 1 stays numeric in this branch. Boxes 2–10 are reset to "N/A" even
@@ -1251,4 +1251,18 @@ Partial Public Class diaDeviceSetting
             SegCoilAddrEnd_1to4(10) = CInt(txtCoilEnd10_1to4.Text)
         End If
     End Sub
+
+    ' Returns the box text to remember. "N/A" keeps the remembered value, and text that cannot
+    ' be converted to a non-negative address is returned as blank so it gets the default.
+    Private Function CapturedAddressText(boxText As String, remembered As String) As String
+        If boxText = "N/A" Then Return remembered
+        Try
+            Dim value As Integer = CInt(CUInt(boxText))
+            Return boxText
+        Catch ex As InvalidCastException
+            Return ""
+        Catch ex As OverflowException
+            Return ""
+        End Try
+    End Function
 End Class
