@@ -394,8 +394,8 @@ Public Class frmMonitorReg
 
         For i = 0 To myParant.ConFigDevice.DeviceQty - 1
 
-            ' Holds the base offset of the register type being processed. Each ladder below
-            ' overwrites it, and the loop after that ladder applies it.
+            ' Holds the base offset of the segment being processed. Each ladder below
+            ' overwrites it, and the loop after that ladder sets it again for each segment.
             Dim range_sta_adr As UInt32
 
             If i < 4 Then
@@ -537,12 +537,17 @@ Public Class frmMonitorReg
 
                 End If
 
-                ' Only the offset chosen for the highest configured segment survives the ladder
-                ' above. This loop adds that one value to every segment of the device. Example:
+                ' The ladder above leaves only the offset of the highest configured segment, so
+                ' this loop chooses the offset again for each segment from its own end. Example:
                 ' start 0 and length 10 give end 9, which is at most 9998, so the offset is 40001
                 ' and the segment becomes 40001 to 40010.
                 For j = 0 To myParant.ConFigDevice.HoldingRegSegmQty_1to4 - 1
 
+                    If WriteEndADR(i, j) <= 9998 Then
+                        range_sta_adr = 40001
+                    Else
+                        range_sta_adr = 400001
+                    End If
                     WriteStartADR(i, j) = range_sta_adr + WriteStartADR(i, j)
                     WriteEndADR(i, j) = range_sta_adr + WriteEndADR(i, j)
 
@@ -693,10 +698,15 @@ Public Class frmMonitorReg
 
                 End If
 
-                ' Same rule as for holding registers: the input offset from the last configured
-                ' segment is added to every segment.
+                ' Same rule as for holding registers: each segment gets the input offset chosen
+                ' from its own end address.
                 For j = 0 To myParant.ConFigDevice.InputRegSegmQty_1to4 - 1
 
+                    If ReadEndADR(i, j) <= 9998 Then
+                        range_sta_adr = IIf((myParant.ConFigDevice.DeviceCtrlSetting And &H10) = &H10, 40001, 30001)
+                    Else
+                        range_sta_adr = IIf((myParant.ConFigDevice.DeviceCtrlSetting And &H10) = &H10, 400001, 300001)
+                    End If
                     ReadStartADR(i, j) = range_sta_adr + ReadStartADR(i, j)
                     ReadEndADR(i, j) = range_sta_adr + ReadEndADR(i, j)
 
@@ -782,8 +792,7 @@ Public Class frmMonitorReg
                     DiscreteEndADR(i, 0) = DiscreteStartADR(i, 0) + myParant.ConFigDevice.DiscreteRegAddrRange1_length_1to4 - 1
 
                     ' Discrete inputs use 10001 for end addresses up to 9998 and 100001 above
-                    ' that. As with the other types, the last configured segment decides the
-                    ' offset for all of them.
+                    ' that, chosen again for each segment in the loop below.
                     If DiscreteEndADR(i, 0) <= 9998 Then
                         range_sta_adr = 10001
                     Else
@@ -902,9 +911,14 @@ Public Class frmMonitorReg
 
                 End If
 
-                ' The discrete offset from the last configured segment is added to every segment.
+                ' As for holding registers, each segment gets the offset chosen from its own end.
                 For j = 0 To myParant.ConFigDevice.DiscreteRegSegmQty_1to4 - 1
 
+                    If DiscreteEndADR(i, j) <= 9998 Then
+                        range_sta_adr = 10001
+                    Else
+                        range_sta_adr = 100001
+                    End If
                     DiscreteStartADR(i, j) = range_sta_adr + DiscreteStartADR(i, j)
                     DiscreteEndADR(i, j) = range_sta_adr + DiscreteEndADR(i, j)
 
@@ -1045,10 +1059,15 @@ Public Class frmMonitorReg
 
                 End If
 
-                ' As for devices 1 to 4, one offset, taken from the last configured segment, is
-                ' added to every holding segment.
+                ' As for devices 1 to 4, each holding segment gets the offset chosen from its own
+                ' end.
                 For j = 0 To myParant.ConFigDevice.HoldingRegSegmQty_5 - 1
 
+                    If WriteEndADR(i, j) <= 9998 Then
+                        range_sta_adr = 40001
+                    Else
+                        range_sta_adr = 400001
+                    End If
                     WriteStartADR(i, j) = range_sta_adr + WriteStartADR(i, j)
                     WriteEndADR(i, j) = range_sta_adr + WriteEndADR(i, j)
 
@@ -1189,10 +1208,14 @@ Public Class frmMonitorReg
                     End If
                 End If
 
-                ' One input offset, taken from the last configured segment, is added to every
-                ' segment.
+                ' Each input segment gets the offset chosen from its own end.
                 For j = 0 To myParant.ConFigDevice.InputRegSegmQty_5 - 1
 
+                    If ReadEndADR(i, j) <= 9998 Then
+                        range_sta_adr = IIf((myParant.ConFigDevice.DeviceCtrlSetting And &H20) = &H20, 40001, 30001)
+                    Else
+                        range_sta_adr = IIf((myParant.ConFigDevice.DeviceCtrlSetting And &H20) = &H20, 400001, 300001)
+                    End If
                     ReadStartADR(i, j) = range_sta_adr + ReadStartADR(i, j)
                     ReadEndADR(i, j) = range_sta_adr + ReadEndADR(i, j)
 
@@ -1400,10 +1423,14 @@ Public Class frmMonitorReg
 
                 End If
 
-                ' One discrete offset, taken from the last configured segment, is added to every
-                ' segment.
+                ' Each discrete segment gets the offset chosen from its own end.
                 For j = 0 To myParant.ConFigDevice.DiscreteRegSegmQty_5 - 1
 
+                    If DiscreteEndADR(i, j) <= 9998 Then
+                        range_sta_adr = 10001
+                    Else
+                        range_sta_adr = 100001
+                    End If
                     DiscreteStartADR(i, j) = range_sta_adr + DiscreteStartADR(i, j)
                     DiscreteEndADR(i, j) = range_sta_adr + DiscreteEndADR(i, j)
 
