@@ -27,7 +27,7 @@ Partial Public Class frmPCUtility
             OpenToolStripMenuItem.Enabled = False  'disable Open menu
 
             Dim DeviceSetting As ConFigDeviceStru
-            Dim fsdata As FileStream
+            Dim fsdata As FileStream = Nothing
             Dim bfdata As BinaryFormatter
             Dim Result As Result
             If DeviceComPort Is Nothing Then
@@ -37,6 +37,7 @@ Partial Public Class frmPCUtility
                     DeviceSetting = CType(bfdata.Deserialize(fsdata), ConFigDeviceStru)
                     fsdata.Close()
                 Catch ex As Exception
+                    If fsdata IsNot Nothing Then fsdata.Close()
                     DeviceSetting.DeviceComPort = "COM1"
                 End Try
                 DeviceComPort = DeviceSetting.DeviceComPort
@@ -71,6 +72,7 @@ Partial Public Class frmPCUtility
                     fsdata.Close()
 
                 Catch ex As Exception
+                    If fsdata IsNot Nothing Then fsdata.Close()
                     ConFigDevice.DeviceComPort = "COM1"
                     ConFigDevice.InputRegSegmQty_1to4 = 1
                     ConFigDevice.InputRegAddrRange1_startAddr_1to4 = &H0
@@ -124,6 +126,7 @@ Partial Public Class frmPCUtility
                 Result = ModbusCtrl.ReadUserDefinedRegisters(&H1, &HD, &H0, 89, fourDeviceConfigRegs)
                 If Result <> 0 Then
                     MsgBox(ModbusCtrl.GetLastErrorString(), MsgBoxStyle.Critical, "Read Device Config Settings Error")
+                    ModbusCtrl.Close()
                     menuItemComOnline.Text = "Connect"
                     DeviceComPort_Is_open = False
                     statusLabel.Text = "Disconnected with Simulator"
@@ -133,6 +136,7 @@ Partial Public Class frmPCUtility
                 Result = ModbusCtrl.ReadUserDefinedRegisters(&H1, &HD, &H59, &H5A, deviceSettingRegs)
                 If Result <> 0 Then
                     MsgBox(ModbusCtrl.GetLastErrorString(), MsgBoxStyle.Critical, "Read Device Config Settings Error")
+                    ModbusCtrl.Close()
                     menuItemComOnline.Text = "Connect"
                     DeviceComPort_Is_open = False
                     statusLabel.Text = "Disconnected with Simulator"
