@@ -109,10 +109,10 @@ Partial Public Class frmPCUtility
         SaveAllToolStripMenuItem.Enabled = False
 
         Try
-            Dim s As IO.FileStream = New IO.FileStream("Garneza_Cur.dcfg", IO.FileMode.Open, IO.FileAccess.Read)
-            Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-            ConFigDevice = b.Deserialize(s)
-            s.Close()
+            Using s As IO.FileStream = New IO.FileStream("Garneza_Cur.dcfg", IO.FileMode.Open, IO.FileAccess.Read)
+                Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                ConFigDevice = b.Deserialize(s)
+            End Using
         Catch ex As Exception
             ConFigDevice.DeviceComPort = "COM1"
             ConFigDevice.InputRegSegmQty_1to4 = 1
@@ -258,20 +258,20 @@ Partial Public Class frmPCUtility
         If fdlg.ShowDialog = DialogResult.OK Then
             If fdlg.FilterIndex = 1 Then
                 FileName4BusConfig = fdlg.FileName
-                Dim s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
-                Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                diaBUSConfig.ConfigData = b.Deserialize(s)
-                diaBUSConfig.Param2Form()
+                Using s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
+                    Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    diaBUSConfig.ConfigData = b.Deserialize(s)
+                    diaBUSConfig.Param2Form()
 
-                s.Close()
+                End Using
             ElseIf fdlg.FilterIndex = 2 Then
                 FileName4DeviceConfig = fdlg.FileName
-                Dim s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
-                Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                ConFigDevice = b.Deserialize(s)
-                diaDeviceConfig.Param2Form()
+                Using s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
+                    Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    ConFigDevice = b.Deserialize(s)
+                    diaDeviceConfig.Param2Form()
 
-                s.Close()
+                End Using
             ElseIf fdlg.FilterIndex = 3 Then
                 If (FileName4StateMachine Is Nothing) Then
                 Else
