@@ -470,19 +470,19 @@ Partial Public Class frmPCUtility
         If fdlg.ShowDialog = DialogResult.OK Then
             If fdlg.FilterIndex = 1 Then
                 FileName4BusConfig = fdlg.FileName
-                Dim s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
-                Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                diaBUSConfig.Form2Param()
-                b.Serialize(s, diaBUSConfig.ConfigData)
+                Using s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
+                    Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    diaBUSConfig.Form2Param()
+                    b.Serialize(s, diaBUSConfig.ConfigData)
 
-                s.Close()
+                End Using
             ElseIf fdlg.FilterIndex = 2 Then
                 FileName4DeviceConfig = fdlg.FileName
-                Dim s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
-                Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                diaDeviceConfig.Form2Param()
-                b.Serialize(s, ConFigDevice)
-                s.Close()
+                Using s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
+                    Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    diaDeviceConfig.Form2Param()
+                    b.Serialize(s, ConFigDevice)
+                End Using
             ElseIf fdlg.FilterIndex = 3 Then
                 OriginalFileName_temp = FileName4StateMachine
                 FileName4StateMachine = fdlg.FileName
@@ -491,6 +491,7 @@ Partial Public Class frmPCUtility
                 My.Computer.FileSystem.CopyFile(ProjectNShape.Name + ".scr", "tmp$$$00.scr", True)
 
                 ProjectNShape.Repository.SaveChanges()
+                EntireStateMachine_Modified = False
                 StoreScriptTag_toFile(ProjectNShape.Name & ".scr")
                 If (ProjectNShape.Name.Equals(FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5))) Then
                 Else
@@ -509,7 +510,6 @@ Partial Public Class frmPCUtility
                 End If
                 My.Computer.FileSystem.DeleteFile("tmp$$$00.nspj")
                 My.Computer.FileSystem.DeleteFile("tmp$$$00.scr")
-                EntireStateMachine_Modified = False
             End If
         End If
     End Sub
@@ -524,29 +524,29 @@ Partial Public Class frmPCUtility
             If (FileName4BusConfig Is Nothing) Then
                 SaveAsToolStripMenuItem_Click(sender, e)
             Else
-                Dim s As IO.FileStream = New IO.FileStream(FileName4BusConfig, IO.FileMode.Create, IO.FileAccess.Write)
-                Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                diaBUSConfig.Form2Param()
-                b.Serialize(s, diaBUSConfig.ConfigData)
-                s.Close()
+                Using s As IO.FileStream = New IO.FileStream(FileName4BusConfig, IO.FileMode.Create, IO.FileAccess.Write)
+                    Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    diaBUSConfig.Form2Param()
+                    b.Serialize(s, diaBUSConfig.ConfigData)
+                End Using
             End If
         ElseIf ActiveFormX Is diaDeviceConfig Then
             If (FileName4DeviceConfig Is Nothing) Then
                 SaveAsToolStripMenuItem_Click(sender, e)
             Else
-                Dim s As IO.FileStream = New IO.FileStream(FileName4DeviceConfig, IO.FileMode.Create, IO.FileAccess.Write)
-                Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                diaDeviceConfig.Form2Param()
-                b.Serialize(s, ConFigDevice)
-                s.Close()
+                Using s As IO.FileStream = New IO.FileStream(FileName4DeviceConfig, IO.FileMode.Create, IO.FileAccess.Write)
+                    Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    diaDeviceConfig.Form2Param()
+                    b.Serialize(s, ConFigDevice)
+                End Using
             End If
         Else
             If (FileName4StateMachine Is Nothing) Then
                 SaveAsToolStripMenuItem_Click(sender, e)
             Else
                 ProjectNShape.Repository.SaveChanges()
-                StoreScriptTag_toFile(ProjectNShape.Name & ".scr")
                 EntireStateMachine_Modified = False
+                StoreScriptTag_toFile(ProjectNShape.Name & ".scr")
                 CopyFile(ProjectNShape.Name + XmlStore1.FileExtension, FileName4StateMachine)
                 CopyFile(ProjectNShape.Name + ".scr", FileName4StateMachine.Substring(0, FileName4StateMachine.Length - 5) & ".scr")
                 CopyFile(ProjectNShape.Name & ".scr", "Garneza_Cur.scr")

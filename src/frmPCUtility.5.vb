@@ -30,11 +30,11 @@ Partial Public Class frmPCUtility
                 SaveAsToolStripMenuItem_Click(sender, e)
             Else
                 ' FileMode.Create overwrites an existing file.
-                Dim fs As New FileStream(FileName4BusConfig, FileMode.Create, FileAccess.Write)
-                Dim bf As New BinaryFormatter()
-                diaBUSConfig.Form2Param()
-                bf.Serialize(fs, diaBUSConfig.ConfigData)
-                fs.Close()
+                Using fs As New FileStream(FileName4BusConfig, FileMode.Create, FileAccess.Write)
+                    Dim bf As New BinaryFormatter()
+                    diaBUSConfig.Form2Param()
+                    bf.Serialize(fs, diaBUSConfig.ConfigData)
+                End Using
             End If
         End If
 
@@ -43,11 +43,11 @@ Partial Public Class frmPCUtility
             If FileName4DeviceConfig Is Nothing Then
                 SaveAsToolStripMenuItem_Click(sender, e)
             Else
-                Dim fs As New FileStream(FileName4DeviceConfig, FileMode.Create, FileAccess.Write)
-                Dim bf As New BinaryFormatter()
-                diaDeviceConfig.Form2Param()
-                bf.Serialize(fs, ConFigDevice)
-                fs.Close()
+                Using fs As New FileStream(FileName4DeviceConfig, FileMode.Create, FileAccess.Write)
+                    Dim bf As New BinaryFormatter()
+                    diaDeviceConfig.Form2Param()
+                    bf.Serialize(fs, ConFigDevice)
+                End Using
             End If
         End If
 
@@ -64,9 +64,9 @@ Partial Public Class frmPCUtility
                 ProjectNShape.Repository.SaveChanges()
                 ' Written after SaveChanges, named after the project and relative to the current
                 ' directory.
-                StoreScriptTag_toFile(ProjectNShape.Name + ".scr")
-
                 EntireStateMachine_Modified = False
+
+                StoreScriptTag_toFile(ProjectNShape.Name + ".scr")
 
                 If FileName4StateMachine Is Nothing Then Exit Sub
                 'if Project Name has been changed, this should be done!
@@ -101,10 +101,13 @@ Partial Public Class frmPCUtility
         Dim fs As FileStream
         Dim sw As StreamWriter
         Try
-            ' If the file cannot be created, nothing is written and no error is shown.
+            ' If the file cannot be created, nothing is written, an error is shown and the state
+            ' machine stays marked as modified.
             fs = New FileStream(filename, FileMode.Create, FileAccess.Write)
             sw = New StreamWriter(fs)
         Catch ex As Exception
+            EntireStateMachine_Modified = True
+            MsgBox("Script file could not be saved: " & ex.Message, MsgBoxStyle.Critical, "Script File")
             Exit Sub
         End Try
 
@@ -149,10 +152,12 @@ Partial Public Class frmPCUtility
                 ' reading it comes back from the marker.
                 If frmDevice(k).DisplayNshape.Diagram.Shapes.ElementAt(i).Tag.ToString.Length >= 3 AndAlso frmDevice(k).DisplayNshape.Diagram.Shapes.ElementAt(i).Tag.ToString.Substring(0, 3).Equals("***") Then
                     sw.WriteLine("******")
-                    sw.WriteLine(frmDevice(k).DisplayNshape.Diagram.Shapes.ElementAt(i).Tag.ToString.Substring(3))
+                    sw.Write(frmDevice(k).DisplayNshape.Diagram.Shapes.ElementAt(i).Tag.ToString.Substring(3))
+                    If Not tagText.EndsWith(vbCrLf) Then sw.WriteLine()
                 Else
                     sw.WriteLine("****")
-                    sw.WriteLine(frmDevice(k).DisplayNshape.Diagram.Shapes.ElementAt(i).Tag.ToString)
+                    sw.Write(frmDevice(k).DisplayNshape.Diagram.Shapes.ElementAt(i).Tag.ToString)
+                    If Not tagText.EndsWith(vbCrLf) Then sw.WriteLine()
                 End If
 
             Next
