@@ -215,8 +215,6 @@ Public Class frmState
 
 
             If myParent.dirty(iStateMachine) Is Nothing Then Exit Sub
-            ' Upper bound equals the shape count, so 4 shapes give 5 entries.
-            ReDim Preserve myParent.dirty(iStateMachine)(CurrentShape.Diagram.Shapes.Count)
             For iA = 0 To myParent.dirty(iStateMachine).Count - 1 Step 1
                 ' I need to check if all the entries are true if so then the order
                 ' the functions are shown will be the same. However once even one is
@@ -227,6 +225,8 @@ Public Class frmState
                     Exit For
                 End If
             Next
+            ' Upper bound equals the shape count, so 4 shapes give 5 entries.
+            ReDim Preserve myParent.dirty(iStateMachine)(CurrentShape.Diagram.Shapes.Count)
 
             ' Count()+1 as upper bound adds two entries, for example 5 becomes 7. The new entries
             ' start False.
