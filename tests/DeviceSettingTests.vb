@@ -40,6 +40,27 @@ Public Class DeviceSettingTests
             Assert.StartsWith("Watchdog addres is not in the range", Leave(dia, dia.txtWatchdogAddr_1to4, "40061"))
             Assert.StartsWith("Modbus ID3 is equal to Modbus ID1", Leave(dia, dia.txtModbusID3, "11"))
             Assert.Equal("Please use 1 to 255 decimal number", Leave(dia, dia.txtModbusID1, ""))
+            Assert.Equal("", Leave(dia, dia.txtModbusID2, "12"))
+            ' Discrete 1to4 is 10005-10020; 6-digit addresses are compared without the prefix.
+            Assert.StartsWith("Modbus Segmens are overlapped", Leave(dia, dia.txtDiscreteStart2_1to4, "100010"))
+            Assert.Equal("Please use 1xxxx or 1xxxxx as address", Leave(dia, dia.txtDiscreteEnd1_1to4, "165537"))
+        Finally
+            dia.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ARangeCountChangeGivesADefaultForTextThatIsNoAddress()
+        Dim main As New frmPCUtility()
+        Dim dia As New diaDeviceSetting(main)
+        Try
+            main.ConFigDevice = SampleDeviceSettings()
+            dia.Param2Form()
+            dia.txtHoldingEnd1_1to4.Text = "4000x"
+            dia.cmbQTYHoldingReg_1to4.SelectedIndex = 2
+            Assert.Equal("40005", dia.txtHoldingEnd1_1to4.Text)
+            Assert.Equal("40010", dia.txtHoldingStart2_1to4.Text)
         Finally
             dia.Dispose()
             main.Dispose()

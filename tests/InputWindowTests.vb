@@ -94,6 +94,14 @@ Public Class InputWindowTests
         CallPrivate(frm, "Timer1_Tick", frm, EventArgs.Empty)
         Assert.Contains("40012 | 1234 |0x4d2", frm.richDevice2WriteReg.Text)
         Assert.Contains("40012 | 0    |0x0", frm.richDevice1WriteReg.Text)
+        ' A segment above the last one keeps the six-digit base its own end needs.
+        main.ConFigDevice.HoldingRegSegmQty_1to4 = 2
+        main.ConFigDevice.HoldingRegAddrRange1_startAddr_1to4 = 60000
+        main.ConFigDevice.HoldingRegAddrRange2_length_1to4 = 1
+        frmMonitorReg.changed = True
+        CallPrivate(frm, "Timer1_Tick", frm, EventArgs.Empty)
+        Assert.Contains("460001| 0", frm.richDevice1WriteReg.Text)
+        Assert.Contains("40001 | 0", frm.richDevice1WriteReg.Text)
     End Sub
 
 End Class

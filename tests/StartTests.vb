@@ -42,6 +42,8 @@ Public Class StartTests
             Assert.Equal("Delay", CType(delay, Dataweb.NShape.Advanced.ICaptionedShape).GetCaptionText(0))
             Assert.Equal("WriteReg(40001) = 1" & vbCrLf, main.frmDevice(1).DisplayNshape.Diagram.Shapes(0).Tag)
             main.Close()
+            ' The restored script keeps its one line break when it is stored again.
+            Assert.Contains("WriteReg(40001) = 1" & vbCrLf & "*****", IO.File.ReadAllText("Garneza_Cur.scr"))
         Finally
             LeaveScratchFolder(oldDir)
         End Try
