@@ -17,26 +17,26 @@ Partial Public Class diaDeviceSetting
         ' a plain Dim they would reset to "N/A" on every selection change, and every reappearing
         ' segment would fall back to its default. The "N/A" starting value means the first fill
         ' always uses the defaults.
-        Static SegStartForImport1 As String = "N/A"
-        Static SegEndForImport1 As String = "N/A"
-        Static SegStartForImport2 As String = "N/A"
-        Static SegEndForImport2 As String = "N/A"
-        Static SegStartForImport3 As String = "N/A"
-        Static SegEndForImport3 As String = "N/A"
-        Static SegStartForImport4 As String = "N/A"
-        Static SegEndForImport4 As String = "N/A"
-        Static SegStartForImport5 As String = "N/A"
-        Static SegEndForImport5 As String = "N/A"
-        Static SegStartForImport6 As String = "N/A"
-        Static SegEndForImport6 As String = "N/A"
-        Static SegStartForImport7 As String = "N/A"
-        Static SegEndForImport7 As String = "N/A"
-        Static SegStartForImport8 As String = "N/A"
-        Static SegEndForImport8 As String = "N/A"
-        Static SegStartForImport9 As String = "N/A"
-        Static SegEndForImport9 As String = "N/A"
-        Static SegStartForImport10 As String = "N/A"
-        Static SegEndForImport10 As String = "N/A"
+        Static lastStart1 As String = "N/A"
+        Static lastEnd1 As String = "N/A"
+        Static lastStart2 As String = "N/A"
+        Static lastEnd2 As String = "N/A"
+        Static lastStart3 As String = "N/A"
+        Static lastEnd3 As String = "N/A"
+        Static lastStart4 As String = "N/A"
+        Static lastEnd4 As String = "N/A"
+        Static lastStart5 As String = "N/A"
+        Static lastEnd5 As String = "N/A"
+        Static lastStart6 As String = "N/A"
+        Static lastEnd6 As String = "N/A"
+        Static lastStart7 As String = "N/A"
+        Static lastEnd7 As String = "N/A"
+        Static lastStart8 As String = "N/A"
+        Static lastEnd8 As String = "N/A"
+        Static lastStart9 As String = "N/A"
+        Static lastEnd9 As String = "N/A"
+        Static lastStart10 As String = "N/A"
+        Static lastEnd10 As String = "N/A"
 
 
         ' This capture has to run before the Select Case below, because every case overwrites the
@@ -44,31 +44,31 @@ Partial Public Class diaDeviceSetting
         ' user has just switched off. A field showing "N/A" leaves its cached value alone. A field
         ' the user emptied stores an empty string, which the cases treat like "N/A" and replace
         ' with a default. Text that CUInt cannot convert stores an empty string too.
-        SegStartForImport1 = CapturedAddressText(txtHoldingStart1_1to4.Text, SegStartForImport1)
-        SegStartForImport2 = CapturedAddressText(txtHoldingStart2_1to4.Text, SegStartForImport2)
-        SegStartForImport3 = CapturedAddressText(txtHoldingStart3_1to4.Text, SegStartForImport3)
-        SegStartForImport4 = CapturedAddressText(txtHoldingStart4_1to4.Text, SegStartForImport4)
-        SegStartForImport5 = CapturedAddressText(txtHoldingStart5_1to4.Text, SegStartForImport5)
-        SegStartForImport6 = CapturedAddressText(txtHoldingStart6_1to4.Text, SegStartForImport6)
-        SegStartForImport7 = CapturedAddressText(txtHoldingStart7_1to4.Text, SegStartForImport7)
-        SegStartForImport8 = CapturedAddressText(txtHoldingStart8_1to4.Text, SegStartForImport8)
-        SegStartForImport9 = CapturedAddressText(txtHoldingStart9_1to4.Text, SegStartForImport9)
-        SegStartForImport10 = CapturedAddressText(txtHoldingStart10_1to4.Text, SegStartForImport10)
+        lastStart1 = CapturedAddressText(txtHoldingStart1_1to4.Text, lastStart1)
+        lastStart2 = CapturedAddressText(txtHoldingStart2_1to4.Text, lastStart2)
+        lastStart3 = CapturedAddressText(txtHoldingStart3_1to4.Text, lastStart3)
+        lastStart4 = CapturedAddressText(txtHoldingStart4_1to4.Text, lastStart4)
+        lastStart5 = CapturedAddressText(txtHoldingStart5_1to4.Text, lastStart5)
+        lastStart6 = CapturedAddressText(txtHoldingStart6_1to4.Text, lastStart6)
+        lastStart7 = CapturedAddressText(txtHoldingStart7_1to4.Text, lastStart7)
+        lastStart8 = CapturedAddressText(txtHoldingStart8_1to4.Text, lastStart8)
+        lastStart9 = CapturedAddressText(txtHoldingStart9_1to4.Text, lastStart9)
+        lastStart10 = CapturedAddressText(txtHoldingStart10_1to4.Text, lastStart10)
 
 
 
         ' End fields follow the same rule: only text other than "N/A" replaces the cached value,
         ' so an end address survives while its segment is hidden.
-        SegEndForImport1 = CapturedAddressText(txtHoldingEnd1_1to4.Text, SegEndForImport1)
-        SegEndForImport2 = CapturedAddressText(txtHoldingEnd2_1to4.Text, SegEndForImport2)
-        SegEndForImport3 = CapturedAddressText(txtHoldingEnd3_1to4.Text, SegEndForImport3)
-        SegEndForImport4 = CapturedAddressText(txtHoldingEnd4_1to4.Text, SegEndForImport4)
-        SegEndForImport5 = CapturedAddressText(txtHoldingEnd5_1to4.Text, SegEndForImport5)
-        SegEndForImport6 = CapturedAddressText(txtHoldingEnd6_1to4.Text, SegEndForImport6)
-        SegEndForImport7 = CapturedAddressText(txtHoldingEnd7_1to4.Text, SegEndForImport7)
-        SegEndForImport8 = CapturedAddressText(txtHoldingEnd8_1to4.Text, SegEndForImport8)
-        SegEndForImport9 = CapturedAddressText(txtHoldingEnd9_1to4.Text, SegEndForImport9)
-        SegEndForImport10 = CapturedAddressText(txtHoldingEnd10_1to4.Text, SegEndForImport10)
+        lastEnd1 = CapturedAddressText(txtHoldingEnd1_1to4.Text, lastEnd1)
+        lastEnd2 = CapturedAddressText(txtHoldingEnd2_1to4.Text, lastEnd2)
+        lastEnd3 = CapturedAddressText(txtHoldingEnd3_1to4.Text, lastEnd3)
+        lastEnd4 = CapturedAddressText(txtHoldingEnd4_1to4.Text, lastEnd4)
+        lastEnd5 = CapturedAddressText(txtHoldingEnd5_1to4.Text, lastEnd5)
+        lastEnd6 = CapturedAddressText(txtHoldingEnd6_1to4.Text, lastEnd6)
+        lastEnd7 = CapturedAddressText(txtHoldingEnd7_1to4.Text, lastEnd7)
+        lastEnd8 = CapturedAddressText(txtHoldingEnd8_1to4.Text, lastEnd8)
+        lastEnd9 = CapturedAddressText(txtHoldingEnd9_1to4.Text, lastEnd9)
+        lastEnd10 = CapturedAddressText(txtHoldingEnd10_1to4.Text, lastEnd10)
         ' SelectedIndex is used directly as the number of active segments, so the list must hold
         ' the counts 0 to 10 in that order. With no selection (-1) no case matches. The fields
         ' then keep their text and enabled state, but the capture above and the array writes below
@@ -150,10 +150,10 @@ Partial Public Class diaDeviceSetting
                 ' An empty or whitespace-only cached value counts as unset, the same as "N/A". A
                 ' cleared field therefore gets its default back on the next count change instead
                 ' of staying blank.
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
                 ' Hidden fields are set to "N/A" so the array writes at the end skip them. On the
                 ' next call the capture also leaves their cached values untouched.
@@ -169,10 +169,10 @@ Partial Public Class diaDeviceSetting
 
                 ' By default segment 1 runs from 40001 to 40005, four apart. Every later default
                 ' start is the previous end plus 5, and its end is that start plus 5.
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
                 txtHoldingEnd2_1to4.Text = "N/A"
                 txtHoldingEnd3_1to4.Text = "N/A"
@@ -208,35 +208,35 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd9_1to4.Enabled = False
                 txtHoldingEnd10_1to4.Enabled = False
 
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
                 ' Defaults chain from the field text set a moment ago, not from a fixed table, so
                 ' this block must follow the end 1 block. With nothing kept, end 1 is 40005 and
                 ' start 2 becomes 40010. If the user kept end 1 as 40100, start 2 becomes 40105.
                 ' The text read here must parse as an unsigned whole number, or CUInt throws and
                 ' the remaining fields of this case are left as they were.
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
                 ' End 2 comes from start 2 as it now stands, whether that value was kept or
                 ' defaulted. Without kept values each later segment is 40010 to 40015, then 40020
                 ' to 40025, and so on.
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
                 txtHoldingStart3_1to4.Text = "N/A"
                 txtHoldingStart4_1to4.Text = "N/A"
@@ -280,38 +280,38 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd9_1to4.Enabled = False
                 txtHoldingEnd10_1to4.Enabled = False
 
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
                 ' Start 3 reads end 2 as set just above. Moving these blocks out of order would
                 ' read text from a previous pass or "N/A", and CUInt throws on "N/A".
-                If SegStartForImport3 = "N/A" OrElse (Trim(SegStartForImport3) = "") Then
+                If lastStart3 = "N/A" OrElse (Trim(lastStart3) = "") Then
                     txtHoldingStart3_1to4.Text = CStr(CUInt(txtHoldingEnd2_1to4.Text) + 5)
                 Else
-                    txtHoldingStart3_1to4.Text = SegStartForImport3
+                    txtHoldingStart3_1to4.Text = lastStart3
                 End If
-                If SegEndForImport3 = "N/A" OrElse (Trim(SegEndForImport3) = "") Then
+                If lastEnd3 = "N/A" OrElse (Trim(lastEnd3) = "") Then
                     txtHoldingEnd3_1to4.Text = CStr(CUInt(txtHoldingStart3_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd3_1to4.Text = SegEndForImport3
+                    txtHoldingEnd3_1to4.Text = lastEnd3
                 End If
                 txtHoldingStart4_1to4.Text = "N/A"
                 txtHoldingStart5_1to4.Text = "N/A"
@@ -351,49 +351,49 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd8_1to4.Enabled = False
                 txtHoldingEnd9_1to4.Enabled = False
                 txtHoldingEnd10_1to4.Enabled = False
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
-                If SegStartForImport3 = "N/A" OrElse (Trim(SegStartForImport3) = "") Then
+                If lastStart3 = "N/A" OrElse (Trim(lastStart3) = "") Then
                     txtHoldingStart3_1to4.Text = CStr(CUInt(txtHoldingEnd2_1to4.Text) + 5)
                 Else
-                    txtHoldingStart3_1to4.Text = SegStartForImport3
+                    txtHoldingStart3_1to4.Text = lastStart3
                 End If
-                If SegEndForImport3 = "N/A" OrElse (Trim(SegEndForImport3) = "") Then
+                If lastEnd3 = "N/A" OrElse (Trim(lastEnd3) = "") Then
                     txtHoldingEnd3_1to4.Text = CStr(CUInt(txtHoldingStart3_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd3_1to4.Text = SegEndForImport3
+                    txtHoldingEnd3_1to4.Text = lastEnd3
                 End If
 
                 ' Start 4 reads end 3 from the block above, so a kept end 3 moves the default for
                 ' segment 4 with it.
-                If SegStartForImport4 = "N/A" OrElse (Trim(SegStartForImport4) = "") Then
+                If lastStart4 = "N/A" OrElse (Trim(lastStart4) = "") Then
                     txtHoldingStart4_1to4.Text = CStr(CUInt(txtHoldingEnd3_1to4.Text) + 5)
                 Else
-                    txtHoldingStart4_1to4.Text = SegStartForImport4
+                    txtHoldingStart4_1to4.Text = lastStart4
                 End If
-                If SegEndForImport4 = "N/A" OrElse (Trim(SegEndForImport4) = "") Then
+                If lastEnd4 = "N/A" OrElse (Trim(lastEnd4) = "") Then
                     txtHoldingEnd4_1to4.Text = CStr(CUInt(txtHoldingStart4_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd4_1to4.Text = SegEndForImport4
+                    txtHoldingEnd4_1to4.Text = lastEnd4
                 End If
                 txtHoldingStart5_1to4.Text = "N/A"
                 txtHoldingStart6_1to4.Text = "N/A"
@@ -431,57 +431,57 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd8_1to4.Enabled = False
                 txtHoldingEnd9_1to4.Enabled = False
                 txtHoldingEnd10_1to4.Enabled = False
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
-                If SegStartForImport3 = "N/A" OrElse (Trim(SegStartForImport3) = "") Then
+                If lastStart3 = "N/A" OrElse (Trim(lastStart3) = "") Then
                     txtHoldingStart3_1to4.Text = CStr(CUInt(txtHoldingEnd2_1to4.Text) + 5)
                 Else
-                    txtHoldingStart3_1to4.Text = SegStartForImport3
+                    txtHoldingStart3_1to4.Text = lastStart3
                 End If
-                If SegEndForImport3 = "N/A" OrElse (Trim(SegEndForImport3) = "") Then
+                If lastEnd3 = "N/A" OrElse (Trim(lastEnd3) = "") Then
                     txtHoldingEnd3_1to4.Text = CStr(CUInt(txtHoldingStart3_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd3_1to4.Text = SegEndForImport3
+                    txtHoldingEnd3_1to4.Text = lastEnd3
                 End If
 
-                If SegStartForImport4 = "N/A" OrElse (Trim(SegStartForImport4) = "") Then
+                If lastStart4 = "N/A" OrElse (Trim(lastStart4) = "") Then
                     txtHoldingStart4_1to4.Text = CStr(CUInt(txtHoldingEnd3_1to4.Text) + 5)
                 Else
-                    txtHoldingStart4_1to4.Text = SegStartForImport4
+                    txtHoldingStart4_1to4.Text = lastStart4
                 End If
-                If SegEndForImport4 = "N/A" OrElse (Trim(SegEndForImport4) = "") Then
+                If lastEnd4 = "N/A" OrElse (Trim(lastEnd4) = "") Then
                     txtHoldingEnd4_1to4.Text = CStr(CUInt(txtHoldingStart4_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd4_1to4.Text = SegEndForImport4
+                    txtHoldingEnd4_1to4.Text = lastEnd4
                 End If
-                If SegStartForImport5 = "N/A" OrElse (Trim(SegStartForImport5) = "") Then
+                If lastStart5 = "N/A" OrElse (Trim(lastStart5) = "") Then
                     txtHoldingStart5_1to4.Text = CStr(CUInt(txtHoldingEnd4_1to4.Text) + 5)
                 Else
-                    txtHoldingStart5_1to4.Text = SegStartForImport5
+                    txtHoldingStart5_1to4.Text = lastStart5
                 End If
-                If SegEndForImport5 = "N/A" OrElse (Trim(SegEndForImport5) = "") Then
+                If lastEnd5 = "N/A" OrElse (Trim(lastEnd5) = "") Then
                     txtHoldingEnd5_1to4.Text = CStr(CUInt(txtHoldingStart5_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd5_1to4.Text = SegEndForImport5
+                    txtHoldingEnd5_1to4.Text = lastEnd5
                 End If
                 txtHoldingStart6_1to4.Text = "N/A"
                 txtHoldingStart7_1to4.Text = "N/A"
@@ -517,67 +517,67 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd8_1to4.Enabled = False
                 txtHoldingEnd9_1to4.Enabled = False
                 txtHoldingEnd10_1to4.Enabled = False
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
-                If SegStartForImport3 = "N/A" OrElse (Trim(SegStartForImport3) = "") Then
+                If lastStart3 = "N/A" OrElse (Trim(lastStart3) = "") Then
                     txtHoldingStart3_1to4.Text = CStr(CUInt(txtHoldingEnd2_1to4.Text) + 5)
                 Else
-                    txtHoldingStart3_1to4.Text = SegStartForImport3
+                    txtHoldingStart3_1to4.Text = lastStart3
                 End If
-                If SegEndForImport3 = "N/A" OrElse (Trim(SegEndForImport3) = "") Then
+                If lastEnd3 = "N/A" OrElse (Trim(lastEnd3) = "") Then
                     txtHoldingEnd3_1to4.Text = CStr(CUInt(txtHoldingStart3_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd3_1to4.Text = SegEndForImport3
+                    txtHoldingEnd3_1to4.Text = lastEnd3
                 End If
 
-                If SegStartForImport4 = "N/A" OrElse (Trim(SegStartForImport4) = "") Then
+                If lastStart4 = "N/A" OrElse (Trim(lastStart4) = "") Then
                     txtHoldingStart4_1to4.Text = CStr(CUInt(txtHoldingEnd3_1to4.Text) + 5)
                 Else
-                    txtHoldingStart4_1to4.Text = SegStartForImport4
+                    txtHoldingStart4_1to4.Text = lastStart4
                 End If
-                If SegEndForImport4 = "N/A" OrElse (Trim(SegEndForImport4) = "") Then
+                If lastEnd4 = "N/A" OrElse (Trim(lastEnd4) = "") Then
                     txtHoldingEnd4_1to4.Text = CStr(CUInt(txtHoldingStart4_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd4_1to4.Text = SegEndForImport4
+                    txtHoldingEnd4_1to4.Text = lastEnd4
                 End If
-                If SegStartForImport5 = "N/A" OrElse (Trim(SegStartForImport5) = "") Then
+                If lastStart5 = "N/A" OrElse (Trim(lastStart5) = "") Then
                     txtHoldingStart5_1to4.Text = CStr(CUInt(txtHoldingEnd4_1to4.Text) + 5)
                 Else
-                    txtHoldingStart5_1to4.Text = SegStartForImport5
+                    txtHoldingStart5_1to4.Text = lastStart5
                 End If
-                If SegEndForImport5 = "N/A" OrElse (Trim(SegEndForImport5) = "") Then
+                If lastEnd5 = "N/A" OrElse (Trim(lastEnd5) = "") Then
                     txtHoldingEnd5_1to4.Text = CStr(CUInt(txtHoldingStart5_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd5_1to4.Text = SegEndForImport5
+                    txtHoldingEnd5_1to4.Text = lastEnd5
                 End If
-                If SegStartForImport6 = "N/A" OrElse (Trim(SegStartForImport6) = "") Then
+                If lastStart6 = "N/A" OrElse (Trim(lastStart6) = "") Then
                     txtHoldingStart6_1to4.Text = CStr(CUInt(txtHoldingEnd5_1to4.Text) + 5)
                 Else
-                    txtHoldingStart6_1to4.Text = SegStartForImport6
+                    txtHoldingStart6_1to4.Text = lastStart6
                 End If
-                If SegEndForImport6 = "N/A" OrElse (Trim(SegEndForImport6) = "") Then
+                If lastEnd6 = "N/A" OrElse (Trim(lastEnd6) = "") Then
                     txtHoldingEnd6_1to4.Text = CStr(CUInt(txtHoldingStart6_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd6_1to4.Text = SegEndForImport6
+                    txtHoldingEnd6_1to4.Text = lastEnd6
                 End If
                 txtHoldingStart7_1to4.Text = "N/A"
                 txtHoldingStart8_1to4.Text = "N/A"
@@ -611,77 +611,77 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd8_1to4.Enabled = False
                 txtHoldingEnd9_1to4.Enabled = False
                 txtHoldingEnd10_1to4.Enabled = False
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
-                If SegStartForImport3 = "N/A" OrElse (Trim(SegStartForImport3) = "") Then
+                If lastStart3 = "N/A" OrElse (Trim(lastStart3) = "") Then
                     txtHoldingStart3_1to4.Text = CStr(CUInt(txtHoldingEnd2_1to4.Text) + 5)
                 Else
-                    txtHoldingStart3_1to4.Text = SegStartForImport3
+                    txtHoldingStart3_1to4.Text = lastStart3
                 End If
-                If SegEndForImport3 = "N/A" OrElse (Trim(SegEndForImport3) = "") Then
+                If lastEnd3 = "N/A" OrElse (Trim(lastEnd3) = "") Then
                     txtHoldingEnd3_1to4.Text = CStr(CUInt(txtHoldingStart3_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd3_1to4.Text = SegEndForImport3
+                    txtHoldingEnd3_1to4.Text = lastEnd3
                 End If
 
-                If SegStartForImport4 = "N/A" OrElse (Trim(SegStartForImport4) = "") Then
+                If lastStart4 = "N/A" OrElse (Trim(lastStart4) = "") Then
                     txtHoldingStart4_1to4.Text = CStr(CUInt(txtHoldingEnd3_1to4.Text) + 5)
                 Else
-                    txtHoldingStart4_1to4.Text = SegStartForImport4
+                    txtHoldingStart4_1to4.Text = lastStart4
                 End If
-                If SegEndForImport4 = "N/A" OrElse (Trim(SegEndForImport4) = "") Then
+                If lastEnd4 = "N/A" OrElse (Trim(lastEnd4) = "") Then
                     txtHoldingEnd4_1to4.Text = CStr(CUInt(txtHoldingStart4_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd4_1to4.Text = SegEndForImport4
+                    txtHoldingEnd4_1to4.Text = lastEnd4
                 End If
-                If SegStartForImport5 = "N/A" OrElse (Trim(SegStartForImport5) = "") Then
+                If lastStart5 = "N/A" OrElse (Trim(lastStart5) = "") Then
                     txtHoldingStart5_1to4.Text = CStr(CUInt(txtHoldingEnd4_1to4.Text) + 5)
                 Else
-                    txtHoldingStart5_1to4.Text = SegStartForImport5
+                    txtHoldingStart5_1to4.Text = lastStart5
                 End If
-                If SegEndForImport5 = "N/A" OrElse (Trim(SegEndForImport5) = "") Then
+                If lastEnd5 = "N/A" OrElse (Trim(lastEnd5) = "") Then
                     txtHoldingEnd5_1to4.Text = CStr(CUInt(txtHoldingStart5_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd5_1to4.Text = SegEndForImport5
+                    txtHoldingEnd5_1to4.Text = lastEnd5
                 End If
-                If SegStartForImport6 = "N/A" OrElse (Trim(SegStartForImport6) = "") Then
+                If lastStart6 = "N/A" OrElse (Trim(lastStart6) = "") Then
                     txtHoldingStart6_1to4.Text = CStr(CUInt(txtHoldingEnd5_1to4.Text) + 5)
                 Else
-                    txtHoldingStart6_1to4.Text = SegStartForImport6
+                    txtHoldingStart6_1to4.Text = lastStart6
                 End If
-                If SegEndForImport6 = "N/A" OrElse (Trim(SegEndForImport6) = "") Then
+                If lastEnd6 = "N/A" OrElse (Trim(lastEnd6) = "") Then
                     txtHoldingEnd6_1to4.Text = CStr(CUInt(txtHoldingStart6_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd6_1to4.Text = SegEndForImport6
+                    txtHoldingEnd6_1to4.Text = lastEnd6
                 End If
-                If SegStartForImport7 = "N/A" OrElse (Trim(SegStartForImport7) = "") Then
+                If lastStart7 = "N/A" OrElse (Trim(lastStart7) = "") Then
                     txtHoldingStart7_1to4.Text = CStr(CUInt(txtHoldingEnd6_1to4.Text) + 5)
                 Else
-                    txtHoldingStart7_1to4.Text = SegStartForImport7
+                    txtHoldingStart7_1to4.Text = lastStart7
                 End If
-                If SegEndForImport7 = "N/A" OrElse (Trim(SegEndForImport7) = "") Then
+                If lastEnd7 = "N/A" OrElse (Trim(lastEnd7) = "") Then
                     txtHoldingEnd7_1to4.Text = CStr(CUInt(txtHoldingStart7_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd7_1to4.Text = SegEndForImport7
+                    txtHoldingEnd7_1to4.Text = lastEnd7
                 End If
                 txtHoldingStart8_1to4.Text = "N/A"
                 txtHoldingStart9_1to4.Text = "N/A"
@@ -713,87 +713,87 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd8_1to4.Enabled = True
                 txtHoldingEnd9_1to4.Enabled = False
                 txtHoldingEnd10_1to4.Enabled = False
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
-                If SegStartForImport3 = "N/A" OrElse (Trim(SegStartForImport3) = "") Then
+                If lastStart3 = "N/A" OrElse (Trim(lastStart3) = "") Then
                     txtHoldingStart3_1to4.Text = CStr(CUInt(txtHoldingEnd2_1to4.Text) + 5)
                 Else
-                    txtHoldingStart3_1to4.Text = SegStartForImport3
+                    txtHoldingStart3_1to4.Text = lastStart3
                 End If
-                If SegEndForImport3 = "N/A" OrElse (Trim(SegEndForImport3) = "") Then
+                If lastEnd3 = "N/A" OrElse (Trim(lastEnd3) = "") Then
                     txtHoldingEnd3_1to4.Text = CStr(CUInt(txtHoldingStart3_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd3_1to4.Text = SegEndForImport3
+                    txtHoldingEnd3_1to4.Text = lastEnd3
                 End If
 
-                If SegStartForImport4 = "N/A" OrElse (Trim(SegStartForImport4) = "") Then
+                If lastStart4 = "N/A" OrElse (Trim(lastStart4) = "") Then
                     txtHoldingStart4_1to4.Text = CStr(CUInt(txtHoldingEnd3_1to4.Text) + 5)
                 Else
-                    txtHoldingStart4_1to4.Text = SegStartForImport4
+                    txtHoldingStart4_1to4.Text = lastStart4
                 End If
-                If SegEndForImport4 = "N/A" OrElse (Trim(SegEndForImport4) = "") Then
+                If lastEnd4 = "N/A" OrElse (Trim(lastEnd4) = "") Then
                     txtHoldingEnd4_1to4.Text = CStr(CUInt(txtHoldingStart4_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd4_1to4.Text = SegEndForImport4
+                    txtHoldingEnd4_1to4.Text = lastEnd4
                 End If
-                If SegStartForImport5 = "N/A" OrElse (Trim(SegStartForImport5) = "") Then
+                If lastStart5 = "N/A" OrElse (Trim(lastStart5) = "") Then
                     txtHoldingStart5_1to4.Text = CStr(CUInt(txtHoldingEnd4_1to4.Text) + 5)
                 Else
-                    txtHoldingStart5_1to4.Text = SegStartForImport5
+                    txtHoldingStart5_1to4.Text = lastStart5
                 End If
-                If SegEndForImport5 = "N/A" OrElse (Trim(SegEndForImport5) = "") Then
+                If lastEnd5 = "N/A" OrElse (Trim(lastEnd5) = "") Then
                     txtHoldingEnd5_1to4.Text = CStr(CUInt(txtHoldingStart5_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd5_1to4.Text = SegEndForImport5
+                    txtHoldingEnd5_1to4.Text = lastEnd5
                 End If
-                If SegStartForImport6 = "N/A" OrElse (Trim(SegStartForImport6) = "") Then
+                If lastStart6 = "N/A" OrElse (Trim(lastStart6) = "") Then
                     txtHoldingStart6_1to4.Text = CStr(CUInt(txtHoldingEnd5_1to4.Text) + 5)
                 Else
-                    txtHoldingStart6_1to4.Text = SegStartForImport6
+                    txtHoldingStart6_1to4.Text = lastStart6
                 End If
-                If SegEndForImport6 = "N/A" OrElse (Trim(SegEndForImport6) = "") Then
+                If lastEnd6 = "N/A" OrElse (Trim(lastEnd6) = "") Then
                     txtHoldingEnd6_1to4.Text = CStr(CUInt(txtHoldingStart6_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd6_1to4.Text = SegEndForImport6
+                    txtHoldingEnd6_1to4.Text = lastEnd6
                 End If
-                If SegStartForImport7 = "N/A" OrElse (Trim(SegStartForImport7) = "") Then
+                If lastStart7 = "N/A" OrElse (Trim(lastStart7) = "") Then
                     txtHoldingStart7_1to4.Text = CStr(CUInt(txtHoldingEnd6_1to4.Text) + 5)
                 Else
-                    txtHoldingStart7_1to4.Text = SegStartForImport7
+                    txtHoldingStart7_1to4.Text = lastStart7
                 End If
-                If SegEndForImport7 = "N/A" OrElse (Trim(SegEndForImport7) = "") Then
+                If lastEnd7 = "N/A" OrElse (Trim(lastEnd7) = "") Then
                     txtHoldingEnd7_1to4.Text = CStr(CUInt(txtHoldingStart7_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd7_1to4.Text = SegEndForImport7
+                    txtHoldingEnd7_1to4.Text = lastEnd7
                 End If
-                If SegStartForImport8 = "N/A" OrElse (Trim(SegStartForImport8) = "") Then
+                If lastStart8 = "N/A" OrElse (Trim(lastStart8) = "") Then
                     txtHoldingStart8_1to4.Text = CStr(CUInt(txtHoldingEnd7_1to4.Text) + 5)
                 Else
-                    txtHoldingStart8_1to4.Text = SegStartForImport8
+                    txtHoldingStart8_1to4.Text = lastStart8
                 End If
-                If SegEndForImport8 = "N/A" OrElse (Trim(SegEndForImport8) = "") Then
+                If lastEnd8 = "N/A" OrElse (Trim(lastEnd8) = "") Then
                     txtHoldingEnd8_1to4.Text = CStr(CUInt(txtHoldingStart8_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd8_1to4.Text = SegEndForImport8
+                    txtHoldingEnd8_1to4.Text = lastEnd8
                 End If
                 txtHoldingStart9_1to4.Text = "N/A"
                 txtHoldingStart10_1to4.Text = "N/A"
@@ -823,97 +823,97 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd8_1to4.Enabled = True
                 txtHoldingEnd9_1to4.Enabled = True
                 txtHoldingEnd10_1to4.Enabled = False
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
-                If SegStartForImport3 = "N/A" OrElse (Trim(SegStartForImport3) = "") Then
+                If lastStart3 = "N/A" OrElse (Trim(lastStart3) = "") Then
                     txtHoldingStart3_1to4.Text = CStr(CUInt(txtHoldingEnd2_1to4.Text) + 5)
                 Else
-                    txtHoldingStart3_1to4.Text = SegStartForImport3
+                    txtHoldingStart3_1to4.Text = lastStart3
                 End If
-                If SegEndForImport3 = "N/A" OrElse (Trim(SegEndForImport3) = "") Then
+                If lastEnd3 = "N/A" OrElse (Trim(lastEnd3) = "") Then
                     txtHoldingEnd3_1to4.Text = CStr(CUInt(txtHoldingStart3_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd3_1to4.Text = SegEndForImport3
+                    txtHoldingEnd3_1to4.Text = lastEnd3
                 End If
 
-                If SegStartForImport4 = "N/A" OrElse (Trim(SegStartForImport4) = "") Then
+                If lastStart4 = "N/A" OrElse (Trim(lastStart4) = "") Then
                     txtHoldingStart4_1to4.Text = CStr(CUInt(txtHoldingEnd3_1to4.Text) + 5)
                 Else
-                    txtHoldingStart4_1to4.Text = SegStartForImport4
+                    txtHoldingStart4_1to4.Text = lastStart4
                 End If
-                If SegEndForImport4 = "N/A" OrElse (Trim(SegEndForImport4) = "") Then
+                If lastEnd4 = "N/A" OrElse (Trim(lastEnd4) = "") Then
                     txtHoldingEnd4_1to4.Text = CStr(CUInt(txtHoldingStart4_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd4_1to4.Text = SegEndForImport4
+                    txtHoldingEnd4_1to4.Text = lastEnd4
                 End If
-                If SegStartForImport5 = "N/A" OrElse (Trim(SegStartForImport5) = "") Then
+                If lastStart5 = "N/A" OrElse (Trim(lastStart5) = "") Then
                     txtHoldingStart5_1to4.Text = CStr(CUInt(txtHoldingEnd4_1to4.Text) + 5)
                 Else
-                    txtHoldingStart5_1to4.Text = SegStartForImport5
+                    txtHoldingStart5_1to4.Text = lastStart5
                 End If
-                If SegEndForImport5 = "N/A" OrElse (Trim(SegEndForImport5) = "") Then
+                If lastEnd5 = "N/A" OrElse (Trim(lastEnd5) = "") Then
                     txtHoldingEnd5_1to4.Text = CStr(CUInt(txtHoldingStart5_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd5_1to4.Text = SegEndForImport5
+                    txtHoldingEnd5_1to4.Text = lastEnd5
                 End If
-                If SegStartForImport6 = "N/A" OrElse (Trim(SegStartForImport6) = "") Then
+                If lastStart6 = "N/A" OrElse (Trim(lastStart6) = "") Then
                     txtHoldingStart6_1to4.Text = CStr(CUInt(txtHoldingEnd5_1to4.Text) + 5)
                 Else
-                    txtHoldingStart6_1to4.Text = SegStartForImport6
+                    txtHoldingStart6_1to4.Text = lastStart6
                 End If
-                If SegEndForImport6 = "N/A" OrElse (Trim(SegEndForImport6) = "") Then
+                If lastEnd6 = "N/A" OrElse (Trim(lastEnd6) = "") Then
                     txtHoldingEnd6_1to4.Text = CStr(CUInt(txtHoldingStart6_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd6_1to4.Text = SegEndForImport6
+                    txtHoldingEnd6_1to4.Text = lastEnd6
                 End If
-                If SegStartForImport7 = "N/A" OrElse (Trim(SegStartForImport7) = "") Then
+                If lastStart7 = "N/A" OrElse (Trim(lastStart7) = "") Then
                     txtHoldingStart7_1to4.Text = CStr(CUInt(txtHoldingEnd6_1to4.Text) + 5)
                 Else
-                    txtHoldingStart7_1to4.Text = SegStartForImport7
+                    txtHoldingStart7_1to4.Text = lastStart7
                 End If
-                If SegEndForImport7 = "N/A" OrElse (Trim(SegEndForImport7) = "") Then
+                If lastEnd7 = "N/A" OrElse (Trim(lastEnd7) = "") Then
                     txtHoldingEnd7_1to4.Text = CStr(CUInt(txtHoldingStart7_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd7_1to4.Text = SegEndForImport7
+                    txtHoldingEnd7_1to4.Text = lastEnd7
                 End If
-                If SegStartForImport8 = "N/A" OrElse (Trim(SegStartForImport8) = "") Then
+                If lastStart8 = "N/A" OrElse (Trim(lastStart8) = "") Then
                     txtHoldingStart8_1to4.Text = CStr(CUInt(txtHoldingEnd7_1to4.Text) + 5)
                 Else
-                    txtHoldingStart8_1to4.Text = SegStartForImport8
+                    txtHoldingStart8_1to4.Text = lastStart8
                 End If
-                If SegEndForImport8 = "N/A" OrElse (Trim(SegEndForImport8) = "") Then
+                If lastEnd8 = "N/A" OrElse (Trim(lastEnd8) = "") Then
                     txtHoldingEnd8_1to4.Text = CStr(CUInt(txtHoldingStart8_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd8_1to4.Text = SegEndForImport8
+                    txtHoldingEnd8_1to4.Text = lastEnd8
                 End If
-                If SegStartForImport9 = "N/A" OrElse (Trim(SegStartForImport9) = "") Then
+                If lastStart9 = "N/A" OrElse (Trim(lastStart9) = "") Then
                     txtHoldingStart9_1to4.Text = CStr(CUInt(txtHoldingEnd8_1to4.Text) + 5)
                 Else
-                    txtHoldingStart9_1to4.Text = SegStartForImport9
+                    txtHoldingStart9_1to4.Text = lastStart9
                 End If
-                If SegEndForImport9 = "N/A" OrElse (Trim(SegEndForImport9) = "") Then
+                If lastEnd9 = "N/A" OrElse (Trim(lastEnd9) = "") Then
                     txtHoldingEnd9_1to4.Text = CStr(CUInt(txtHoldingStart9_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd9_1to4.Text = SegEndForImport9
+                    txtHoldingEnd9_1to4.Text = lastEnd9
                 End If
                 ' Only segment 10 is hidden here. Its cached start and end remain for when ten
                 ' segments are chosen.
@@ -945,110 +945,110 @@ Partial Public Class diaDeviceSetting
                 txtHoldingEnd8_1to4.Enabled = True
                 txtHoldingEnd9_1to4.Enabled = True
                 txtHoldingEnd10_1to4.Enabled = True
-                If SegStartForImport1 = "N/A" OrElse (Trim(SegStartForImport1) = "") Then
+                If lastStart1 = "N/A" OrElse (Trim(lastStart1) = "") Then
                     txtHoldingStart1_1to4.Text = "40001"
                 Else
-                    txtHoldingStart1_1to4.Text = SegStartForImport1
+                    txtHoldingStart1_1to4.Text = lastStart1
                 End If
 
-                If SegEndForImport1 = "N/A" OrElse (Trim(SegEndForImport1) = "") Then
+                If lastEnd1 = "N/A" OrElse (Trim(lastEnd1) = "") Then
                     txtHoldingEnd1_1to4.Text = "40005"
                 Else
-                    txtHoldingEnd1_1to4.Text = SegEndForImport1
+                    txtHoldingEnd1_1to4.Text = lastEnd1
                 End If
-                If SegStartForImport2 = "N/A" OrElse (Trim(SegStartForImport2) = "") Then
+                If lastStart2 = "N/A" OrElse (Trim(lastStart2) = "") Then
                     txtHoldingStart2_1to4.Text = CStr(CUInt(txtHoldingEnd1_1to4.Text) + 5)
                 Else
-                    txtHoldingStart2_1to4.Text = SegStartForImport2
+                    txtHoldingStart2_1to4.Text = lastStart2
                 End If
-                If SegEndForImport2 = "N/A" OrElse (Trim(SegEndForImport2) = "") Then
+                If lastEnd2 = "N/A" OrElse (Trim(lastEnd2) = "") Then
                     txtHoldingEnd2_1to4.Text = CStr(CUInt(txtHoldingStart2_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd2_1to4.Text = SegEndForImport2
+                    txtHoldingEnd2_1to4.Text = lastEnd2
                 End If
-                If SegStartForImport3 = "N/A" OrElse (Trim(SegStartForImport3) = "") Then
+                If lastStart3 = "N/A" OrElse (Trim(lastStart3) = "") Then
                     txtHoldingStart3_1to4.Text = CStr(CUInt(txtHoldingEnd2_1to4.Text) + 5)
                 Else
-                    txtHoldingStart3_1to4.Text = SegStartForImport3
+                    txtHoldingStart3_1to4.Text = lastStart3
                 End If
-                If SegEndForImport3 = "N/A" OrElse (Trim(SegEndForImport3) = "") Then
+                If lastEnd3 = "N/A" OrElse (Trim(lastEnd3) = "") Then
                     txtHoldingEnd3_1to4.Text = CStr(CUInt(txtHoldingStart3_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd3_1to4.Text = SegEndForImport3
+                    txtHoldingEnd3_1to4.Text = lastEnd3
                 End If
 
-                If SegStartForImport4 = "N/A" OrElse (Trim(SegStartForImport4) = "") Then
+                If lastStart4 = "N/A" OrElse (Trim(lastStart4) = "") Then
                     txtHoldingStart4_1to4.Text = CStr(CUInt(txtHoldingEnd3_1to4.Text) + 5)
                 Else
-                    txtHoldingStart4_1to4.Text = SegStartForImport4
+                    txtHoldingStart4_1to4.Text = lastStart4
                 End If
-                If SegEndForImport4 = "N/A" OrElse (Trim(SegEndForImport4) = "") Then
+                If lastEnd4 = "N/A" OrElse (Trim(lastEnd4) = "") Then
                     txtHoldingEnd4_1to4.Text = CStr(CUInt(txtHoldingStart4_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd4_1to4.Text = SegEndForImport4
+                    txtHoldingEnd4_1to4.Text = lastEnd4
                 End If
-                If SegStartForImport5 = "N/A" OrElse (Trim(SegStartForImport5) = "") Then
+                If lastStart5 = "N/A" OrElse (Trim(lastStart5) = "") Then
                     txtHoldingStart5_1to4.Text = CStr(CUInt(txtHoldingEnd4_1to4.Text) + 5)
                 Else
-                    txtHoldingStart5_1to4.Text = SegStartForImport5
+                    txtHoldingStart5_1to4.Text = lastStart5
                 End If
-                If SegEndForImport5 = "N/A" OrElse (Trim(SegEndForImport5) = "") Then
+                If lastEnd5 = "N/A" OrElse (Trim(lastEnd5) = "") Then
                     txtHoldingEnd5_1to4.Text = CStr(CUInt(txtHoldingStart5_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd5_1to4.Text = SegEndForImport5
+                    txtHoldingEnd5_1to4.Text = lastEnd5
                 End If
-                If SegStartForImport6 = "N/A" OrElse (Trim(SegStartForImport6) = "") Then
+                If lastStart6 = "N/A" OrElse (Trim(lastStart6) = "") Then
                     txtHoldingStart6_1to4.Text = CStr(CUInt(txtHoldingEnd5_1to4.Text) + 5)
                 Else
-                    txtHoldingStart6_1to4.Text = SegStartForImport6
+                    txtHoldingStart6_1to4.Text = lastStart6
                 End If
-                If SegEndForImport6 = "N/A" OrElse (Trim(SegEndForImport6) = "") Then
+                If lastEnd6 = "N/A" OrElse (Trim(lastEnd6) = "") Then
                     txtHoldingEnd6_1to4.Text = CStr(CUInt(txtHoldingStart6_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd6_1to4.Text = SegEndForImport6
+                    txtHoldingEnd6_1to4.Text = lastEnd6
                 End If
-                If SegStartForImport7 = "N/A" OrElse (Trim(SegStartForImport7) = "") Then
+                If lastStart7 = "N/A" OrElse (Trim(lastStart7) = "") Then
                     txtHoldingStart7_1to4.Text = CStr(CUInt(txtHoldingEnd6_1to4.Text) + 5)
                 Else
-                    txtHoldingStart7_1to4.Text = SegStartForImport7
+                    txtHoldingStart7_1to4.Text = lastStart7
                 End If
-                If SegEndForImport7 = "N/A" OrElse (Trim(SegEndForImport7) = "") Then
+                If lastEnd7 = "N/A" OrElse (Trim(lastEnd7) = "") Then
                     txtHoldingEnd7_1to4.Text = CStr(CUInt(txtHoldingStart7_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd7_1to4.Text = SegEndForImport7
+                    txtHoldingEnd7_1to4.Text = lastEnd7
                 End If
-                If SegStartForImport8 = "N/A" OrElse (Trim(SegStartForImport8) = "") Then
+                If lastStart8 = "N/A" OrElse (Trim(lastStart8) = "") Then
                     txtHoldingStart8_1to4.Text = CStr(CUInt(txtHoldingEnd7_1to4.Text) + 5)
                 Else
-                    txtHoldingStart8_1to4.Text = SegStartForImport8
+                    txtHoldingStart8_1to4.Text = lastStart8
                 End If
-                If SegEndForImport8 = "N/A" OrElse (Trim(SegEndForImport8) = "") Then
+                If lastEnd8 = "N/A" OrElse (Trim(lastEnd8) = "") Then
                     txtHoldingEnd8_1to4.Text = CStr(CUInt(txtHoldingStart8_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd8_1to4.Text = SegEndForImport8
+                    txtHoldingEnd8_1to4.Text = lastEnd8
                 End If
-                If SegStartForImport9 = "N/A" OrElse (Trim(SegStartForImport9) = "") Then
+                If lastStart9 = "N/A" OrElse (Trim(lastStart9) = "") Then
                     txtHoldingStart9_1to4.Text = CStr(CUInt(txtHoldingEnd8_1to4.Text) + 5)
                 Else
-                    txtHoldingStart9_1to4.Text = SegStartForImport9
+                    txtHoldingStart9_1to4.Text = lastStart9
                 End If
-                If SegEndForImport9 = "N/A" OrElse (Trim(SegEndForImport9) = "") Then
+                If lastEnd9 = "N/A" OrElse (Trim(lastEnd9) = "") Then
                     txtHoldingEnd9_1to4.Text = CStr(CUInt(txtHoldingStart9_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd9_1to4.Text = SegEndForImport9
+                    txtHoldingEnd9_1to4.Text = lastEnd9
                 End If
                 ' Start 10 reads end 9 as set just above, so it follows any kept values in
                 ' segments 1 to 9. For example, a kept end 9 of 40200 gives a start 10 of 40205
                 ' and an end 10 of 40210.
-                If SegStartForImport10 = "N/A" OrElse (Trim(SegStartForImport10) = "") Then
+                If lastStart10 = "N/A" OrElse (Trim(lastStart10) = "") Then
                     txtHoldingStart10_1to4.Text = CStr(CUInt(txtHoldingEnd9_1to4.Text) + 5)
                 Else
-                    txtHoldingStart10_1to4.Text = SegStartForImport10
+                    txtHoldingStart10_1to4.Text = lastStart10
                 End If
-                If SegEndForImport10 = "N/A" OrElse (Trim(SegEndForImport10) = "") Then
+                If lastEnd10 = "N/A" OrElse (Trim(lastEnd10) = "") Then
                     txtHoldingEnd10_1to4.Text = CStr(CUInt(txtHoldingStart10_1to4.Text) + 5)
                 Else
-                    txtHoldingEnd10_1to4.Text = SegEndForImport10
+                    txtHoldingEnd10_1to4.Text = lastEnd10
                 End If
         End Select
 
