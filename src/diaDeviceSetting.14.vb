@@ -234,9 +234,9 @@ Partial Public Class diaDeviceSetting
                 ' default shifts with it.
                 If PrevInputStart2_5 = "N/A" OrElse Trim(PrevInputStart2_5) = "" Then
                     ' CUInt needs the text of end 1 to be a non-negative whole number, which the
-                    ' capture step makes sure of by remembering other text as empty. Assigning the numeric sum
-                    ' straight to Text relies on implicit conversion, which compiles only with
-                    ' Option Strict Off.
+                    ' capture step makes sure of by remembering other text as empty. Assigning
+                    ' the numeric sum straight to Text relies on implicit conversion, which
+                    ' compiles only with Option Strict Off.
                     txtInputStart2_5.Text = CUInt(txtInputEnd1_5.Text) + 5
                 Else
                     txtInputStart2_5.Text = PrevInputStart2_5

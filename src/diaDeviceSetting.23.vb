@@ -679,14 +679,7 @@ Partial Public Class diaDeviceSetting
         Dim tb As TextBox
 
         tb = DirectCast(sender, TextBox)
-        If (Not reRange.IsMatch(tb.Text)) Then
-            MsgBox("Please use 1xxxx or 1xxxxx as address", , "Segment Start/End address")
-            tb.SelectAll()
-            tb.Focus()
-            tb.BackColor = Color.Yellow
-            Return False
-        End If
-        If CInt(tb.Text.Substring(1)) > &H10000 Then
+        If (Not reRange.IsMatch(tb.Text)) OrElse CInt(tb.Text.Substring(1)) > &H10000 Then
             MsgBox("Please use 1xxxx or 1xxxxx as address", , "Segment Start/End address")
             tb.SelectAll()
             tb.Focus()

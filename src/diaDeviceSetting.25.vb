@@ -167,14 +167,7 @@ Partial Public Class diaDeviceSetting
         ' gets stored.
         RE = New System.Text.RegularExpressions.Regex("^[1]{1}\d{4,5}$")
         TB = sender
-        If RE.IsMatch(TB.Text) = False Then
-            MsgBox("Please use 1xxxx or 1xxxxx as address", MsgBoxStyle.OkOnly, "Segment Start/End address")
-            TB.SelectAll()
-            TB.Focus()
-            TB.BackColor = Color.Yellow
-            Return False
-        End If
-        If CInt(TB.Text.Substring(1)) > &H10000 Then
+        If RE.IsMatch(TB.Text) = False OrElse CInt(TB.Text.Substring(1)) > &H10000 Then
             MsgBox("Please use 1xxxx or 1xxxxx as address", MsgBoxStyle.OkOnly, "Segment Start/End address")
             TB.SelectAll()
             TB.Focus()

@@ -49,9 +49,9 @@ Partial Public Class diaDeviceSetting
         ' box showing "N/A" never replaces its remembered value, but any other text does,
         ' including an empty string. An empty or blank remembered value is later treated like
         ' "N/A" and replaced by a default, and so is text that CUInt cannot convert, which is
-        ' remembered as empty. Example: choose 5 segments, type new numbers into
-        ' segment 4, drop to 2, then go back to 5. Segment 4 reappears with the typed numbers,
-        ' because they were captured when the count dropped to 2.
+        ' remembered as empty. Example: choose 5 segments, type new numbers into segment 4, drop
+        ' to 2, then go back to 5. Segment 4 reappears with the typed numbers, because they were
+        ' captured when the count dropped to 2.
         v_strDiscreteStart2_1to4 = CapturedAddressText(txtDiscreteStart2_1to4.Text, v_strDiscreteStart2_1to4)
         v_strDiscreteStart3_1to4 = CapturedAddressText(txtDiscreteStart3_1to4.Text, v_strDiscreteStart3_1to4)
         v_strDiscreteStart4_1to4 = CapturedAddressText(txtDiscreteStart4_1to4.Text, v_strDiscreteStart4_1to4)
