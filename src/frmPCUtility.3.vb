@@ -167,19 +167,32 @@ Partial Public Class frmPCUtility
                             frmDevice(i).Text = "Device " & (i + 1).ToString
                             frmDevice(i).MdiParent = Me
                             frmDevice(i).Show()
-                            ReDim dirty(i)(CInt(frmDevice(i).DisplayNshape.Diagram.Shapes.Count))
-                            For n = 0 To frmDevice(i).DisplayNshape.Diagram.Shapes.Count - 1
-                                Try
-                                    dirty(i)(n) = True
-                                Catch ex As Exception
+                            If frmDevice(i).DisplayNshape.Diagram IsNot Nothing Then
+                                ReDim dirty(i)(CInt(frmDevice(i).DisplayNshape.Diagram.Shapes.Count))
+                                For n = 0 To frmDevice(i).DisplayNshape.Diagram.Shapes.Count - 1
+                                    Try
+                                        dirty(i)(n) = True
+                                    Catch ex As Exception
 
-                                End Try
+                                    End Try
 
-                            Next n
+                                Next n
+                            End If
 
                         End If
                         If frmDevice(i).DisplayNshape.Diagram Is Nothing Then
                             frmDevice(i).Show()
+                            ' Showing loads the diagram only into a window that has not loaded yet;
+                            ' a project without this device's diagram cannot run.
+                            If frmDevice(i).DisplayNshape.Diagram Is Nothing Then
+                                MsgBox("Please open State machine file firstly", MsgBoxStyle.Critical, "State machine is not open")
+                                ModbusCtrl.Close()
+                                menuItemComOnline.Text = "Connect"
+                                DeviceComPort_Is_open = False
+                                statusLabel.Text = "Disconnected with Simulator"
+                                OpenToolStripMenuItem.Enabled = True  'enable Open menu
+                                Exit Sub
+                            End If
                             ReDim dirty(i)(CInt(frmDevice(i).DisplayNshape.Diagram.Shapes.Count))
                             For n = 0 To frmDevice(i).DisplayNshape.Diagram.Shapes.Count - 1
                                 Try

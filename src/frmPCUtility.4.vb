@@ -260,6 +260,7 @@ Partial Public Class frmPCUtility
                 FileName4BusConfig = fdlg.FileName
                 Using s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
                     Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    b.Binder = New ConfigFileBinder(GetType(ConFigStru))
                     diaBUSConfig.ConfigData = b.Deserialize(s)
                     diaBUSConfig.Param2Form()
 
@@ -268,6 +269,7 @@ Partial Public Class frmPCUtility
                 FileName4DeviceConfig = fdlg.FileName
                 Using s As IO.FileStream = CType(fdlg.OpenFile(), IO.FileStream)
                     Dim b As Runtime.Serialization.Formatters.Binary.BinaryFormatter = New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    b.Binder = New ConfigFileBinder(GetType(ConFigDeviceStru))
                     ConFigDevice = b.Deserialize(s)
                     diaDeviceConfig.Param2Form()
 
@@ -564,4 +566,23 @@ Partial Public Class frmPCUtility
             My.Computer.FileSystem.CopyFile(source, destination, True)
         End If
     End Sub
+
+    ''' <summary>
+    ''' Lets a configuration file that the user opens hold only the structure its type stands for,
+    ''' so that a file from elsewhere cannot make the formatter build objects of any other type.
+    ''' </summary>
+    Private Class ConfigFileBinder
+        Inherits Runtime.Serialization.SerializationBinder
+
+        Private ReadOnly expected As Type
+
+        Public Sub New(ByVal expected As Type)
+            Me.expected = expected
+        End Sub
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            If typeName = expected.FullName Then Return expected
+            Throw New Runtime.Serialization.SerializationException(typeName & " is no " & expected.Name)
+        End Function
+    End Class
 End Class

@@ -88,10 +88,29 @@ Public Class DeviceSettingTests
             CallPrivate(main, "OpenToolStripMenuItem_Click", main, EventArgs.Empty)
             Assert.Equal(SampleDeviceSettings(), main.ConFigDevice)
             Assert.Equal("12", dia.txtModbusID2.Text)
+            ' A .dcfg holding another type is refused before any object of that type is built.
+            Using s As New FileStream("other.dcfg", FileMode.Create)
+                Dim b As New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+                b.Serialize(s, New NotAConfig())
+            End Using
+            AnswerFileDialog(Path.Combine(Environment.CurrentDirectory, "other.dcfg"))
+            Assert.ThrowsAny(Of Exception)(Sub() CallPrivate(main, "OpenToolStripMenuItem_Click", main, EventArgs.Empty))
+            Assert.False(NotAConfig.Built)
+            Assert.Equal(SampleDeviceSettings(), main.ConFigDevice)
         Finally
             main.Dispose()
             LeaveScratchFolder(oldDir)
         End Try
     End Sub
+
+    <Serializable>
+    Private Class NotAConfig
+        Public Shared Built As Boolean
+
+        <Runtime.Serialization.OnDeserialized>
+        Private Sub Deserialized(context As Runtime.Serialization.StreamingContext)
+            Built = True
+        End Sub
+    End Class
 
 End Class
